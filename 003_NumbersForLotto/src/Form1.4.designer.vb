@@ -1,0 +1,59 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Rdbt40 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdbt30 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rdbt0 As System.Windows.Forms.RadioButton
+    Friend WithEvents NupdwnNS As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BtnAvanti As System.Windows.Forms.Button
+    Friend WithEvents BtnIndietro As System.Windows.Forms.Button
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnPro As System.Windows.Forms.Button
+    Friend WithEvents BtnCG As System.Windows.Forms.Button
+    Friend WithEvents BtnAvvioCG As System.Windows.Forms.Button
+    Friend WithEvents Panelx As System.Windows.Forms.Panel
+    Friend WithEvents BtnCancellaRTB As System.Windows.Forms.Button
+    Friend WithEvents BtnSalvaRTB As System.Windows.Forms.Button
+    Friend WithEvents BtnStampaRTB As System.Windows.Forms.Button
+    Friend WithEvents CbxStatistiche As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnAmbiTutte As System.Windows.Forms.Button
+    Friend WithEvents NumUpDownNcorr As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TB_Esiti As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLeMigliori As System.Windows.Forms.Button
+    Friend WithEvents NumUpDownNumC As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BtnSimula As System.Windows.Forms.Button
+    Friend WithEvents NumUpDownAV As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GrBoxSim As System.Windows.Forms.GroupBox
+    Friend WithEvents CBCorPosiz1 As System.Windows.Forms.CheckBox
+    Friend WithEvents NumUpDownTcNspia As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumUpDownCoE3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumUpDownCoE2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumUpDownCoE1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label_3 As System.Windows.Forms.Label
+    Friend WithEvents Label_e2 As System.Windows.Forms.Label
+    Friend WithEvents Label_e1 As System.Windows.Forms.Label
+    Friend WithEvents NupDperc As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BtnStopSimula As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents TLabelStato As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LinkLabel_Ultimo As System.Windows.Forms.LinkLabel
+    Friend WithEvents LabelTime As System.Windows.Forms.Label
+    Friend WithEvents TimerTime As System.Windows.Forms.Timer
+    Friend WithEvents TimerColori As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BtnMetodoX As System.Windows.Forms.Button
+    Friend WithEvents CBCorPosiz2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CBCorPosiz3 As System.Windows.Forms.CheckBox
+    Friend WithEvents BGWsim2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BGWsim3 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents NumUpDownAmbi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TimerDataI As System.Windows.Forms.Timer
+    Friend WithEvents TimerDataA As System.Windows.Forms.Timer
+    Friend WithEvents BtnRisultati As System.Windows.Forms.Button
+
+End Class
