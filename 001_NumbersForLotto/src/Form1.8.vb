@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private LstQuaterne,
-            LstTerni As List(Of String)
-    Public PrimoEstr, SecondoEstr,
-           TerzoEstr, QuartoEstr, QuintoEstr As List(Of String)
 
     ''' <summary>
     ''' Verifica i risultati delle sortite.

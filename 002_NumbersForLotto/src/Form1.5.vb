@@ -4,7 +4,6 @@ Imports System.Math
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend Cariche As Boolean
 
 #Region " Pulsanti archivio estrazioni"
 
@@ -536,7 +535,7 @@ Partial Public Class Form1
 
             Mtdo = "Elaborazione"
 
-            ContaRisultati(Ruotatx, DataEstrazine, NupUP)
+            ContaRisultati(Ruotatx, DataEstrazine)
 
         End If
 

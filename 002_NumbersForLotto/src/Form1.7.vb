@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Friend Ritardi90Numeri(), Frequenza90Numeri(), Frequenza90Numeri90cicli(), _
-        Frequenza90NumeriUlt2cicli() As Integer
 
     ''' <summary>
     ''' Recomputes every statistic, then fills the 90-row table only if the button is enabled.

@@ -531,6 +531,44 @@ uscita:
         Next
     End Sub
 
+    ''' <summary>
+    ''' Svuota l'archivio virtuale della simulazione e i punteggi ricavati da esso.
+    ''' </summary>
+    Friend Sub AzzeraArchivioVirtuale()
+        ArchVirtPrimoEstr.Clear()
+        ArchVirtSecondoEs.Clear()
+        ArchVirtTerzoEstr.Clear()
+        ArchVirtQuartoEst.Clear()
+        ArchVirtQuintoEst.Clear()
+        Array.Clear(VirtNum90StatNspia, 0, VirtNum90StatNspia.Length)
+    End Sub
+
+    ''' <summary>
+    ''' Scrive in TB_Esiti i primi NupdowNum numeri con il punteggio più alto; a pari punteggio
+    ''' vince il numero più basso, un punteggio 0 non viene mai scelto.
+    ''' </summary>
+    Friend Sub VisualizzaMiglioriN(ByVal Punteggi() As Long)
+        Dim Scelti As New List(Of Integer)
+        TB_Esiti.Text &= "  Dalla simulazione, i migliori " & NupdowNum.Value & " numeri :"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        For I As Integer = 1 To CInt(NupdowNum.Value)
+            Dim indxMaxNum As Integer = 0
+            Dim maxNum As Long = 0
+            For n As Integer = 1 To Punteggi.Length
+                If Punteggi(n - 1) > maxNum And Not Scelti.Contains(n) Then
+                    maxNum = Punteggi(n - 1)
+                    indxMaxNum = n
+                End If
+            Next
+            If indxMaxNum > 0 Then
+                Scelti.Add(indxMaxNum)
+                TB_Esiti.Text &= "  " & indxMaxNum
+            End If
+            If I Mod 5 = 0 Then TB_Esiti.Text &= vbCrLf & vbCrLf
+        Next
+        TB_Esiti.Text &= vbCrLf
+    End Sub
+
     Private Sub Cbx3Sim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cbx3Sim.Click
         ' Presets by NUDSim value; other values leave the fields unchanged. NumericUpDown.Value
         ' throws outside Minimum..Maximum, so the designer ranges must admit 200000, 500000 and

@@ -23,14 +23,14 @@ Partial Public Class Form1
   ''' </summary>
   Dim NumeroVersione As String = " v.1.0.5.4 "
 
-  Dim NomeArchivio As String = "" ' senza estensione
+  Friend NomeArchivio As String = "" ' senza estensione
 
   Dim temp As Integer = 0
   Dim min As Integer = 0
   Dim FlagSimula As Boolean = True ' Attiva la 1a pagina in Init
   Dim Consenso As Boolean = False
   Dim Consenso2 As Boolean = False
-  Dim Consenso3 As Boolean = False
+  Friend Consenso3 As Boolean = False
   Dim iManuale As Boolean = False
   Dim Passo As Integer = 0
   Public VettComb1(4) As Integer
@@ -58,11 +58,11 @@ Partial Public Class Form1
   Dim SortiN90Totali(89) As Long
   Dim Num90StatNspia(89) As Long
   Dim VirtNum90StatNspia(89) As Long
-  Dim Ritardi90Numeri(89) As Integer
-  Dim Frequenza90Numeri(89) As Integer
-  Dim Frequenza90Numeri90cicli(89) As Integer
-  Dim Frequenza90NumeriUlt2cicli(89) As Integer
-  Dim ArrayIndiceFrequenze90n(89) As Double
+  Friend Ritardi90Numeri(89) As Integer
+  Friend Frequenza90Numeri(89) As Integer
+  Friend Frequenza90Numeri90cicli(89) As Integer
+  Friend Frequenza90NumeriUlt2cicli(89) As Integer
+  Friend ArrayIndiceFrequenze90n(89) As Double
   Dim ListaNpiuUsciti As New List(Of String)
   Dim VNJ1(4) As Integer
   Dim VNJ2(4) As Integer
@@ -80,14 +80,14 @@ Partial Public Class Form1
   Dim Vpos2g(3) As Integer
   Dim Vpos3g(3) As Integer
   Dim Vpos4g(3) As Integer
-  Dim LstArchivio As New List(Of String)
-  Dim DataArchivio As New List(Of String)
-  Dim RuoteArchivio As New List(Of String)
-  Dim PrimoEstr As New List(Of String)
-  Dim SecondoEstr As New List(Of String)
-  Dim TerzoEstr As New List(Of String)
-  Dim QuartoEstr As New List(Of String)
-  Dim QuintoEstr As New List(Of String)
+  Friend LstArchivio As New List(Of String)
+  Friend DataArchivio As New List(Of String)
+  Friend RuoteArchivio As New List(Of String)
+  Friend PrimoEstr As New List(Of String)
+  Friend SecondoEstr As New List(Of String)
+  Friend TerzoEstr As New List(Of String)
+  Friend QuartoEstr As New List(Of String)
+  Friend QuintoEstr As New List(Of String)
   Dim Ripetizioni As Integer = 0
   Dim lstNumScelti As New List(Of Integer)
   Dim lstNumScelti2 As New List(Of Integer)
@@ -138,7 +138,7 @@ Partial Public Class Form1
         Directory.CreateDirectory(Percorso)
         ' crea un file con estanzione txt
         Dim MyFile As StreamWriter = _
-          New StreamWriter("C:\Archivio_Estrazioni_NforLotto\storico01-oggi.txt")
+          New StreamWriter(Path.Combine(Percorso, "storico01-oggi.txt"))
         ' WriteLine adds a line break after the resource text.
         MyFile.WriteLine(My.Resources.storico01_oggi)
         MyFile.Close()

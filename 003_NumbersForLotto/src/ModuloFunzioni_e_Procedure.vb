@@ -16,7 +16,7 @@ Module ModuloFunzioni_e_Procedure
         Do
             Lista90N1 = Num90Stat(w) / 1000 '---> Da X capitali
             Lista90N2 = Form1.ArrayIndiceFrequenze90n(w) '---> da 0,89 a 2,03. Max 2 capitali
-            Lista90N3 = Form1.funIndiceConvenienza(w) / 1.3
+            Lista90N3 = Form1.fIndiceConvenienza(w) / 1.3
             Lista90N4 = Form1.Frequenza90Numeri90cicli(w) '----> X capitale
             Lista90N5 = Form1.Frequenza90NumeriUlt2cicli(w) + 1 '----> Max 3 capitali
 
@@ -199,7 +199,7 @@ Module ModuloFunzioni_e_Procedure
         Form1.FunStatFreq90nUlt2C(Ruota, DataEstraz)
         Form1.IndiceFrequenza90n(Form1.EstrazioniContate)
         For nV = 1 To 90
-            VdefF += Form1.funIndiceConvenienza(nV - 1)
+            VdefF += Form1.fIndiceConvenienza(nV - 1)
         Next
 
         VdefF /= 90
@@ -242,7 +242,7 @@ Module ModuloFunzioni_e_Procedure
                 End If
             End If
 
-            If Form1.funIndiceConvenienza(K - 1) >= IncideConv And Not ListaEstrat.Contains(K) Then
+            If Form1.fIndiceConvenienza(K - 1) >= IncideConv And Not ListaEstrat.Contains(K) Then
                 ListaEstrat.Add(K)
             End If
 

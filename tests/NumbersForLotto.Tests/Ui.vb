@@ -1,0 +1,143 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: runs the tests' window work on one thread, as the program runs on one, starts the
+''' program's own main window once, and answers the modal dialogs it opens as a person would.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Lavori As New BlockingCollection(Of Action)
+    Private Filo As Thread
+    Private ReadOnly Risposte As New Queue(Of Action(Of Form))
+    Private ReadOnly Visti As New HashSet(Of Form)
+    Private Orologio As Windows.Forms.Timer
+    ''' <summary>Texts of the message boxes shown, in order.</summary>
+    Public ReadOnly Messaggi As New List(Of String)
+    ''' <summary>The working folder the program was started in.</summary>
+    Public Cartella As String
+
+    ''' <summary>Runs the work on the window thread and waits for it.</summary>
+    Public Sub Esegui(lavoro As Action)
+        SyncLock Lavori
+            If Filo Is Nothing Then
+                Filo = New Thread(AddressOf Ciclo) With {.IsBackground = True}
+                Filo.SetApartmentState(ApartmentState.STA)
+                Filo.Start()
+            End If
+        End SyncLock
+        Dim fatto As New ManualResetEventSlim
+        Dim errore As Exception = Nothing
+        Lavori.Add(Sub()
+                       Try
+                           lavoro()
+                       Catch ex As Exception
+                           errore = ex
+                       End Try
+                       fatto.Set()
+                   End Sub)
+        If Not fatto.Wait(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("window thread")
+        If errore IsNot Nothing Then Throw New Exception(errore.ToString())
+    End Sub
+
+    Public Function Esegui(Of T)(lavoro As Func(Of T)) As T
+        Dim r As T
+        Esegui(Sub() r = lavoro())
+        Return r
+    End Function
+
+    Private Sub Ciclo()
+        Orologio = New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Orologio.Tick, AddressOf Controlla
+        Orologio.Start()
+        For Each lavoro In Lavori.GetConsumingEnumerable()
+            lavoro()
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>The program's own start: the default instance of Form1, shown, as its Main does.</summary>
+    Public Function Avvia() As NumbersForLotto.Form1
+        Return Esegui(Function()
+                          Dim f = NumbersForLotto.My.MyProject.Forms.Form1
+                          If Not f.Visible Then
+                              Cartella = Path.Combine(Path.GetTempPath(), "nfl-" & Guid.NewGuid().ToString("N"))
+                              Directory.CreateDirectory(Cartella)
+                              Environment.CurrentDirectory = Cartella
+                              f.Show()
+                              Application.DoEvents()
+                          End If
+                          Return f
+                      End Function)
+    End Function
+
+    ''' <summary>The archive file written at the first start.</summary>
+    Public ReadOnly Property FileArchivio As String
+        Get
+            Return Path.Combine(Cartella, "C:\Archivio_Estrazioni_NforLotto", "storico01-oggi.txt")
+        End Get
+    End Property
+
+    ''' <summary>Lets the window thread run its timers for a while.</summary>
+    Public Sub Attendi(millisecondi As Integer)
+        Dim fine = DateTime.Now.AddMilliseconds(millisecondi)
+        While DateTime.Now < fine
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>Queues how the next modal dialog is answered.</summary>
+    Public Sub Rispondi(risposta As Action(Of Form))
+        SyncLock Risposte
+            Risposte.Enqueue(risposta)
+        End SyncLock
+    End Sub
+
+    Public Sub Premi(risultato As DialogResult)
+        Rispondi(Sub(f) Clicca(f, risultato))
+    End Sub
+
+    ''' <summary>Types a path in a file dialog and presses its Open/Save button.</summary>
+    Public Sub ScegliFile(percorso As String)
+        Rispondi(Sub(f)
+                     Dim casella = Controlli(f).First(Function(c) TypeOf c Is ComboBox AndAlso c.Enabled)
+                     casella.Text = percorso
+                     f.AcceptButton.PerformClick()
+                 End Sub)
+    End Sub
+
+    ''' <summary>Types a text in an input box and presses OK.</summary>
+    Public Sub Scrivi(testo As String)
+        Rispondi(Sub(f)
+                     Controlli(f).OfType(Of TextBox)().First().Text = testo
+                     Clicca(f, DialogResult.OK)
+                 End Sub)
+    End Sub
+
+    Public Function Controlli(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controlli(x)))
+    End Function
+
+    Private Sub Clicca(f As Form, risultato As DialogResult)
+        Dim b = Controlli(f).OfType(Of Button)().FirstOrDefault(Function(x) x.DialogResult = risultato)
+        If b IsNot Nothing Then b.PerformClick() Else f.DialogResult = risultato
+    End Sub
+
+    Private Sub Controlla(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Modal AndAlso f.Visible AndAlso Not Visti.Contains(f) Then
+                Visti.Add(f)
+                Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                If campo IsNot Nothing Then Messaggi.Add(CStr(campo.GetValue(f)))
+                Dim risposta As Action(Of Form) = Nothing
+                SyncLock Risposte
+                    If Risposte.Count > 0 Then risposta = Risposte.Dequeue()
+                End SyncLock
+                If risposta Is Nothing Then Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel)) Else risposta(f)
+            End If
+        Next
+    End Sub
+End Module
