@@ -233,7 +233,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonAppunti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAppunti.Click
-        Form2.Show()
+        Appunti.Show()
     End Sub
 
     Private Sub TextBoxLimitePT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxLimitePT.Click
@@ -518,12 +518,12 @@ Partial Public Class Form1
 
     Private Sub Button90n_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button90n.Click
         ' The list is cleared first so repeated clicks do not duplicate entries.
-        Form3.ListBoxN90.Items.Clear()
+        TabStatistiche.ListBoxN90.Items.Clear()
         For Each vN As String In ListaNpiuUsciti
-            Form3.ListBoxN90.Items.Add(vN)
+            TabStatistiche.ListBoxN90.Items.Add(vN)
         Next
-        Form3.Text = " Lista sortite dei 90 numeri "
-        Form3.Show()
+        TabStatistiche.Text = " Lista sortite dei 90 numeri "
+        TabStatistiche.Show()
     End Sub
 
     ''' <summary>

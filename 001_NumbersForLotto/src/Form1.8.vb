@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' Verifica i risultati delle sortite.
     ''' </summary>
     Public Sub ContaRisultati(Ruota As String, Data As String)
-        ' A Ruota of "." stands for an unknown wheel. It stops here with a message, before Form2
+        ' A Ruota of "." stands for an unknown wheel. It stops here with a message, before Appunti
         ' is opened.
         If Ruota = "." Then
             MsgBox(" Parametri errati, Ruota sconosciuta. ", MsgBoxStyle.Information)
@@ -29,21 +29,21 @@ Partial Public Class Form1
         If NTs > lstNumScelti.Count Then
             Exit Sub
         End If
-        Form2.Show()
-        Form2.TextBoxNotes.Text &= vbNewLine + vbNewLine
-        Form2.TextBoxNotes.Text &= _
+        Appunti.Show()
+        Appunti.TextBoxNotes.Text &= vbNewLine + vbNewLine
+        Appunti.TextBoxNotes.Text &= _
                                 "                                Elenco risultati,  conteggio dei punti realizzati. "
-        Form2.TextBoxNotes.Text &= vbNewLine
-        Form2.TextBoxNotes.Text &= _
+        Appunti.TextBoxNotes.Text &= vbNewLine
+        Appunti.TextBoxNotes.Text &= _
                           "                                ----------------------------------------------------------------  "
-        Form2.TextBoxNotes.Text &= vbNewLine + vbNewLine + vbNewLine
-        Form2.TextBoxNotes.Text &= "                 Ruota di - " + RuotaNome + "  dalla data di - " + _
+        Appunti.TextBoxNotes.Text &= vbNewLine + vbNewLine + vbNewLine
+        Appunti.TextBoxNotes.Text &= "                 Ruota di - " + RuotaNome + "  dalla data di - " + _
                Data + "  by Ultimo. "
-        Form2.TextBoxNotes.Text &= vbNewLine + vbNewLine + vbNewLine
-        Form2.TextBoxNotes.Text &= "         Numeri selezionati da verificare = " + CStr(NTs) + _
+        Appunti.TextBoxNotes.Text &= vbNewLine + vbNewLine + vbNewLine
+        Appunti.TextBoxNotes.Text &= "         Numeri selezionati da verificare = " + CStr(NTs) + _
                 "   per  " + CStr(NReps) + "  estrazioni consecutive. "
-        Form2.TextBoxNotes.Text &= vbNewLine + vbNewLine
-        Form2.TextBoxNotes.ForeColor = Color.Blue
+        Appunti.TextBoxNotes.Text &= vbNewLine + vbNewLine
+        Appunti.TextBoxNotes.ForeColor = Color.Blue
         ' DataArchivio, RuoteArchivio and the five Estr lists are parallel, one row per wheel per
         ' draw, and Ind indexes all of them. This outer loop only skips ahead to the start date.
         ' Once it is found, the inner loop walks the rows from index 0.
@@ -97,18 +97,18 @@ Partial Public Class Form1
                         Next
                         n1 += 1
                     Loop While n1 <= 4
-                    Form2.TextBoxNotes.Text &= vbNewLine
-                    Form2.TextBoxNotes.Text &= _
+                    Appunti.TextBoxNotes.Text &= vbNewLine
+                    Appunti.TextBoxNotes.Text &= _
                         " Esito della  " + CStr(ContuRuota) + " estrazione, del " + _
                         DataArchivio(Ind) + ",  numeri usciti = " + CStr(NCorrNr) + "  ( " + _
                         strNr + " )   numeri statistica = [ " + _
                         strNrStatistica + " ]"
-                    Form2.TextBoxNotes.Text &= vbNewLine
-                    Form2.TextBoxNotes.Text &= " Passi usciti alla  " + CStr(ContuRuota) + _
+                    Appunti.TextBoxNotes.Text &= vbNewLine
+                    Appunti.TextBoxNotes.Text &= " Passi usciti alla  " + CStr(ContuRuota) + _
                         " estr.= " + CStr(NCorrPass) + "  ( " + strPass + _
                         " ), N.Estr.=(" + item2 + " " + CStr(Pass(0)) + " " + CStr(Pass(1)) + " " + _
                         CStr(Pass(2)) + " " + CStr(Pass(3)) + " " + CStr(Pass(4)) + ")"
-                    Form2.TextBoxNotes.Text &= vbNewLine
+                    Appunti.TextBoxNotes.Text &= vbNewLine
                 End If
                 ' Stop after NReps reported draws or at the last archive row.
                 If ContuRuota = NReps Or Ind = RuoteArchivio.Count - 1 Then Exit For

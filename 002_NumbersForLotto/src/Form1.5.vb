@@ -7,7 +7,7 @@ Partial Public Class Form1
 
 #Region " Pulsanti archivio estrazioni"
 
-    Private Sub ButtonPiùSortiti_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonPiùSortiti_Click(sender As System.Object, e As System.EventArgs) Handles ButtonPiùSortiti.Click
         ' Both pick lists are emptied so that each report ranks from scratch.
         lstNumScelti.Clear()
         lstNumScelti2.Clear()
@@ -159,14 +159,14 @@ Partial Public Class Form1
         Cariche = False
     End Sub
 
-    Private Sub BtnAggiornaInt_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnAggiornaInt_Click(sender As System.Object, e As System.EventArgs) Handles BtnAggiornaInt.Click
         ' The update windows open only while Consenso3 is False.
         If Consenso3 = False Then
             Aggiorna_Archivio.Show()
         End If
     End Sub
 
-    Private Sub BtnAggiornaMan_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnAggiornaMan_Click(sender As System.Object, e As System.EventArgs) Handles BtnAggiornaMan.Click
         If Consenso3 = False Then
             Form_Archivio.Show()
         End If
@@ -422,7 +422,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ButtonVediArchivio_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonVediArchivio_Click(sender As System.Object, e As System.EventArgs) Handles ButtonVediArchivio.Click
         If LstArchivio.Count > 0 And Consenso3 = False Then
 
             TabStatistiche.ListBoxN90.Items.Clear()
@@ -524,7 +524,7 @@ Partial Public Class Form1
 
 #Region "Elaborazione"
 
-    Private Sub ButtonEsiti_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ButtonEsiti_Click(sender As System.Object, e As System.EventArgs) Handles ButtonEsiti.Click
 
         ' Results can only be counted after a report has filled lstNumScelti.
         If lstNumScelti.Count > 0 Then

@@ -230,13 +230,13 @@ Partial Public Class Form1
         DBavanti()
     End Sub
 
-    Private Sub BtnPro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPro.Click
         GroupBox1.Visible = False
         Panelx.Visible = True
         TLabelStato.Text = " Stato:  Attivato - Pro "
     End Sub
 
-    Private Sub BtnCG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCG.Click
         GroupBox1.Visible = True
         Panelx.Visible = False
         TLabelStato.Text = " Stato:  Attivato - Click and Go "

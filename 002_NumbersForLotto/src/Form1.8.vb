@@ -393,14 +393,14 @@ Partial Public Class Form1
 
    End Sub
 
-   Private Sub BtnCancellaRTB_Click(sender As Object, e As EventArgs)
+   Private Sub BtnCancellaRTB_Click(sender As Object, e As EventArgs) Handles BtnCancellaRTB.Click
 
       ' Replaces the whole report with a title and the current time.
       TB_Esiti.Text = "  Numbersforlotto  " & My.Computer.Clock.LocalTime.ToLongDateString & "   Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString
 
    End Sub
 
-   Private Sub BtnSalvaRTB_Click(sender As Object, e As EventArgs)
+   Private Sub BtnSalvaRTB_Click(sender As Object, e As EventArgs) Handles BtnSalvaRTB.Click
 
       Dim FileSalvaRTB As New SaveFileDialog
 
@@ -419,7 +419,7 @@ Partial Public Class Form1
 
    End Sub
 
-   Private Sub BtnStampaRTB_Click(sender As Object, e As EventArgs)
+   Private Sub BtnStampaRTB_Click(sender As Object, e As EventArgs) Handles BtnStampaRTB.Click
 
       Dim PrintDlg As New PrintDialog
       Dim FileStampaRTB As New OpenFileDialog
@@ -511,7 +511,7 @@ Partial Public Class Form1
 
    End Sub
 
-   Private Sub BtnAmbiTutte_Click(sender As Object, e As EventArgs)
+   Private Sub BtnAmbiTutte_Click(sender As Object, e As EventArgs) Handles BtnAmbiTutte.Click
 
       Dim DtaEstrazione As String
 

@@ -201,6 +201,15 @@ Partial Public Class Form1
     Application.DoEvents()
   End Sub
 
+  Private Sub TimerTime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerTime.Tick
+    LabelTime.Text = "  Time: " & My.Computer.Clock.LocalTime.ToLongTimeString
+  End Sub
+
+  Private Sub TimerColori_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerColori.Tick
+    ' The wheel chosen last stays Gold until the next tick, then gets back its own colour.
+    FunCambiaColoriControls()
+  End Sub
+
   Private Sub BtnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStop.Click
     Pausa = 2
     BtnElabora.Enabled = True

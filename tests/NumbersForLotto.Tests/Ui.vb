@@ -38,7 +38,7 @@ Public Module Ui
                        End Try
                        fatto.Set()
                    End Sub)
-        If Not fatto.Wait(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("window thread")
+        If Not fatto.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("window thread")
         If errore IsNot Nothing Then Throw New Exception(errore.ToString())
     End Sub
 
@@ -80,6 +80,15 @@ Public Module Ui
         End Get
     End Property
 
+    ''' <summary>
+    ''' Presses a wheel button on the main window; the first time, the archive is opened from the
+    ''' file dialog in the archive folder, as a person would.
+    ''' </summary>
+    Public Sub ScegliRuota(f As NumbersForLotto.Form1, nome As String)
+        If Esegui(Function() f.LstArchivio.Count) = 0 Then ScegliFile(FileArchivio)
+        Esegui(Sub() Controlli(f).OfType(Of Button)().First(Function(b) b.Text = nome AndAlso b.Parent Is f.Panel3).PerformClick())
+    End Sub
+
     ''' <summary>Lets the window thread run its timers for a while.</summary>
     Public Sub Attendi(millisecondi As Integer)
         Dim fine = DateTime.Now.AddMilliseconds(millisecondi)
@@ -103,7 +112,7 @@ Public Module Ui
     ''' <summary>Types a path in a file dialog and presses its Open/Save button.</summary>
     Public Sub ScegliFile(percorso As String)
         Rispondi(Sub(f)
-                     Dim casella = Controlli(f).First(Function(c) TypeOf c Is ComboBox AndAlso c.Enabled)
+                     Dim casella = Controlli(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList)
                      casella.Text = percorso
                      f.AcceptButton.PerformClick()
                  End Sub)
@@ -136,7 +145,12 @@ Public Module Ui
                 SyncLock Risposte
                     If Risposte.Count > 0 Then risposta = Risposte.Dequeue()
                 End SyncLock
-                If risposta Is Nothing Then Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel)) Else risposta(f)
+                System.Console.Error.WriteLine("DIALOG " & f.GetType().FullName & " | " & String.Join(", ", Controlli(f).Select(Function(c) c.GetType().Name & ":" & c.Name & ":" & c.Text & ":" & c.Enabled)))
+                Try
+                    If risposta Is Nothing Then Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel)) Else risposta(f)
+                Catch ex As Exception
+                    System.Console.Error.WriteLine("ERR " & ex.ToString())
+                End Try
             End If
         Next
     End Sub
