@@ -206,8 +206,19 @@ Partial Public Class Form1
   End Sub
 
   Private Sub TimerColori_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerColori.Tick
-    ' The wheel chosen last stays Gold until the next tick, then gets back its own colour.
-    FunCambiaColoriControls()
+    ' The wheel buttons in Panel3 swap their two colours. The Gold one, the chosen wheel, stays
+    ' Gold, and the colour it gets back follows the swap.
+    For Each cntrl As Object In Me.Panel3.Controls
+      Dim ctl As Button = TryCast(cntrl, Button)
+      If ctl IsNot Nothing Then
+        If ctl.BackColor = Color.Aquamarine Then
+          ctl.BackColor = Color.MediumTurquoise
+        ElseIf ctl.BackColor = Color.MediumTurquoise Then
+          ctl.BackColor = Color.Aquamarine
+        End If
+      End If
+    Next
+    If ColorePulsante = 1 Or ColorePulsante = 2 Then ColorePulsante = 3 - ColorePulsante
   End Sub
 
   Private Sub BtnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStop.Click
