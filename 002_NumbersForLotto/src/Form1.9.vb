@@ -569,6 +569,283 @@ uscita:
         TB_Esiti.Text &= vbCrLf
     End Sub
 
+    ''' <summary>
+    ''' LeMigliori: genera NumUpDownNumC cinquine con i numeri usciti nelle ultime NupD_Cicli × 18
+    ''' estrazioni della ruota e tiene in ArrayCinqPU2 le NupDnCinquine con l'indice più alto.
+    ''' L'indice di una cinquina è la somma di fIndiceConvenienza dei suoi cinque numeri, che
+    ''' riassume numeri spia, ritardi e frequenze della ruota alla data scelta.
+    ''' </summary>
+    Private Sub BtnLeMigliori_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLeMigliori.Click
+
+        Dim Data = TextBoxDataEstrazione.Text
+        Dim Ruota = Label3Ruota.Text
+        Dim NomeRuota = RitornaNomeRuota(Ruota)
+
+        ' Come Click and Go, ogni ricerca comincia un resoconto nuovo.
+        TB_Esiti.Text = "          Programma Numbers_for_Lotto_" & NumeroVersione & " per il gioco del Lotto, by Esempio "
+        TB_Esiti.Text &= vbCrLf & vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Oggi in data : " & My.Computer.Clock.LocalTime.ToLongDateString & "  alle Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString()
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Per la Ruota di________ " & NomeRuota & " ___________ "
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Dall'ultima estrazione del____  " & Data & " ____"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Ricerca delle migliori " & NupDnCinquine.Value & " cinquine su " & NumUpDownNumC.Value & " generate :"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+
+        If Data = "Anno/Mese/Giorno" Or NomeRuota = "" Then
+            TB_Esiti.Text &= " Non hai ancora scelto la Ruota !  ========>>>>>>> "
+            Exit Sub
+        End If
+
+        Disabilita(sender.text, "")
+        LabelAvvisi.Text = " Ricerca delle migliori cinquine... "
+        Application.DoEvents()
+
+        ' Riempie le statistiche della ruota alla data, e LstStatEstrazFreq90n con tutti i numeri
+        ' usciti nelle ultime NupD_Cicli × 18 estrazioni: un numero uscito più volte vi compare
+        ' più volte, e quindi viene scelto più spesso.
+        StatisticheNscelti(Ruota, Data, Nothing)
+        Dim IndiceN(89) As Double
+        For n As Integer = 0 To 89
+            IndiceN(n) = fIndiceConvenienza(n)
+        Next
+
+        Dim NumCinq As Integer = NupDnCinquine.Value
+        Dim Migliori As New List(Of String)
+        Dim IndiciMigliori As New List(Of Double)
+        Dim rndCinq As New Random
+        Dim VetC(4) As Integer
+        ProgressBar1.Value = 0
+        ProgressBar1.Maximum = NumUpDownNumC.Value
+
+        For k As Integer = 1 To NumUpDownNumC.Value
+            For x As Integer = 0 To 4
+                VetC(x) = LstStatEstrazFreq90n(rndCinq.Next(0, LstStatEstrazFreq90n.Count))
+                ' Un numero già nella cinquina si estrae di nuovo.
+                If Array.IndexOf(VetC, VetC(x), 0, x) >= 0 Then x -= 1
+            Next
+            Dim Indice As Double = IndiceN(VetC(0) - 1) + IndiceN(VetC(1) - 1) + IndiceN(VetC(2) - 1) + IndiceN(VetC(3) - 1) + IndiceN(VetC(4) - 1)
+            ' La lista resta in ordine di indice decrescente; a pari indice resta davanti la
+            ' cinquina trovata prima, e una cinquina già tenuta non entra due volte.
+            If Migliori.Count < NumCinq OrElse Indice > IndiciMigliori(NumCinq - 1) Then
+                VSort(VetC, 5)
+                Dim Cinq As String = " " & VetC(0) & " " & VetC(1) & " " & VetC(2) & " " & VetC(3) & " " & VetC(4)
+                If Not Migliori.Contains(Cinq) Then
+                    Dim Pos As Integer = Migliori.Count
+                    Do While Pos > 0 AndAlso Indice > IndiciMigliori(Pos - 1)
+                        Pos -= 1
+                    Loop
+                    Migliori.Insert(Pos, Cinq)
+                    IndiciMigliori.Insert(Pos, Indice)
+                    If Migliori.Count > NumCinq Then
+                        Migliori.RemoveAt(NumCinq)
+                        IndiciMigliori.RemoveAt(NumCinq)
+                    End If
+                End If
+            End If
+            If k Mod 10000 = 0 Then
+                ProgressBar1.Value = k
+                Application.DoEvents()
+            End If
+        Next
+
+        ' Click and Go stampa queste cinquine finché il cambio di data (InizializzaV) non le cancella.
+        Array.Clear(ArrayCinqPU2, 0, ArrayCinqPU2.Length)
+        TB_Esiti.Text &= "  LeMigliori cinquine: " & vbCrLf & vbCrLf
+        For c As Integer = 0 To Migliori.Count - 1
+            ArrayCinqPU2(c) = Migliori(c)
+            TB_Esiti.Text &= "     " & Migliori(c) & "     indice = " & Math.Round(IndiciMigliori(c), 3) & vbCrLf & vbCrLf
+        Next
+        ProgressBar1.Value = 0
+        LabelAvvisi.Text = " Ricerca delle migliori cinquine conclusa. "
+        Abilita(sender.text, "")
+
+    End Sub
+
+    ''' <summary>
+    ''' Simulazione: genera l'archivio virtuale (ArchVirtPrimoEstr … ArchVirtQuintoEst) di
+    ''' NumUpDownAV estrazioni con i numeri delle ultime NupD_Cicli × 18 estrazioni reali della
+    ''' ruota, vi cerca le sequenze che ripetono le tre estrazioni reali (VettComb1x … VettComb3x)
+    ''' e dà punti in VirtNum90StatNspia ai numeri dell'estrazione virtuale che le segue. Con
+    ''' Cbx3Sim ripete NUDSim simulazioni e mostra solo i numeri scelti in tutte.
+    ''' </summary>
+    Private Sub BtnSimula_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSimula.Click
+
+        Dim Data = TextBoxDataEstrazione.Text
+        Dim Ruota = Label3Ruota.Text
+        Dim NomeRuota = RitornaNomeRuota(Ruota)
+
+        TB_Esiti.Text = "          Programma Numbers_for_Lotto_" & NumeroVersione & " per il gioco del Lotto, by Esempio "
+        TB_Esiti.Text &= vbCrLf & vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Oggi in data : " & My.Computer.Clock.LocalTime.ToLongDateString & "  alle Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString()
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Per la Ruota di________ " & NomeRuota & " ___________ "
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Dall'ultima estrazione del____  " & Data & " ____"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Simulazione di " & NumUpDownAV.Value & " estrazioni dalle ultime " & NupD_Cicli.Value & " x 18 estrazioni reali :"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+
+        If Data = "Anno/Mese/Giorno" Or NomeRuota = "" Then
+            TB_Esiti.Text &= " Non hai ancora scelto la Ruota !  ========>>>>>>> "
+            Exit Sub
+        End If
+
+        Disabilita(sender.text, "")
+        BtnStopSimula.Visible = True
+        LabelAvvisi.Text = " Attendi, simulazione in corso... "
+        Application.DoEvents()
+
+        ' LstStatEstrazFreq90n: tutti i numeri delle ultime NupD_Cicli × 18 estrazioni della ruota;
+        ' LstPrimoEstrRuota … LstQuintoEstRuota: quelli usciti in ciascuna posizione.
+        FunStatFreq90n100C(Ruota, Data)
+        ' Con CbxMetX prendono punti solo i numeri che sceglie la ricerca statistica del MetodoX.
+        Dim ConMetX As Boolean = CbxMetX.Checked
+        Dim ListaMetX As New List(Of Integer)
+        If ConMetX Then ListaMetX = StatisticheNscelti(Ruota, Data, Nothing)
+
+        Dim ListePos() As List(Of Integer) = {LstPrimoEstrRuota, LstSecondoEsRuota, LstTerzoEstrRuota, LstQuartoEstRuota, LstQuintoEstRuota}
+        Dim ArchVirt() As List(Of Integer) = {ArchVirtPrimoEstr, ArchVirtSecondoEs, ArchVirtTerzoEstr, ArchVirtQuartoEst, ArchVirtQuintoEst}
+        ' Terzultima, penultima e ultima estrazione reale nell'ordine di uscita (le copie x non
+        ' sono ordinate), con le soglie NumUpDownCoE1 … 3 ("più di").
+        Dim EstrReali As Integer()() = {VettComb1x, VettComb2x, VettComb3x}
+        Dim Soglie() As Integer = {NumUpDownCoE1.Value, NumUpDownCoE2.Value, NumUpDownCoE3.Value}
+        ' Nel riquadro le caselle stanno in ordine inverso: CBCorPosiz3 accanto alla soglia della
+        ' terzultima, CBCorPosiz1 accanto a quella dell'ultima.
+        Dim Posizionali() As Boolean = {CBCorPosiz3.Checked, CBCorPosiz2.Checked, CBCorPosiz1.Checked}
+        Dim SogliaTot As Integer = NumUpDownTcNspia.Value
+        ' In millesimi: NupDperc 50 dà 500, metà dei numeri dai numeri totali e metà dalla posizione.
+        Dim Perc As Integer = RitornaPercentuale(NupDperc.Value)
+        Dim NumSim As Integer = 1
+        If Cbx3Sim.Checked Then NumSim = NUDSim.Value
+        Dim NrLoop As Long = 0
+        Dim Fermata As Boolean = False
+        Dim rndSim As New Random
+        Dim VEstr(4) As Integer
+        lstNumpiùSimulazioni.Clear()
+
+        For Sim As Integer = 1 To NumSim
+
+            AzzeraArchivioVirtuale()
+            LblCount.Text = CStr(Sim)
+            ProgressBar1.Value = 0
+            ProgressBar1.Maximum = NumUpDownAV.Value
+            ' Conta i giri di estrazione, numeri ripetuti ed estratti di nuovo compresi.
+            Dim Tentativi As Long = 0
+
+            For NrEstr As Integer = 1 To NumUpDownAV.Value
+                For x As Integer = 0 To 4
+                    Tentativi += 1
+                    If rndSim.Next(1, 1001) <= Perc Then
+                        VEstr(x) = LstStatEstrazFreq90n(rndSim.Next(0, LstStatEstrazFreq90n.Count))
+                    Else
+                        VEstr(x) = ListePos(x)(rndSim.Next(0, ListePos(x).Count))
+                    End If
+                    ' Un numero già nell'estrazione si estrae di nuovo.
+                    If Array.IndexOf(VEstr, VEstr(x), 0, x) >= 0 Then x -= 1
+                Next
+                For x As Integer = 0 To 4
+                    ArchVirt(x).Add(VEstr(x))
+                Next
+                If NrEstr Mod 5000 = 0 Then
+                    ProgressBar1.Value = NrEstr
+                    Application.DoEvents()
+                    ' BtnStopSimula mette Pausa = 2, come BtnStop per Elaborazione.
+                    If Pausa = 2 Then
+                        Pausa = 1
+                        Fermata = True
+                        Exit For
+                    End If
+                End If
+            Next
+            If Fermata Then Exit For
+
+            ' Le estrazioni virtuali i, i + 1 e i + 2 devono avere con terzultima, penultima e
+            ' ultima estrazione reale più corrispondenze della rispettiva soglia, e in tutto più di
+            ' NumUpDownTcNspia; allora ogni numero dell'estrazione i + 3 prende il totale delle
+            ' corrispondenze. Si prova prima l'ultima, che con i valori iniziali scarta di più.
+            Dim Sequenze As Integer = 0
+            For i As Integer = 0 To ArchVirtPrimoEstr.Count - 4
+                Dim TotC As Integer = 0
+                For r As Integer = 2 To 0 Step -1
+                    Dim C As Integer = 0
+                    For x As Integer = 0 To 4
+                        For y As Integer = 0 To 4
+                            If ArchVirt(x)(i + r) = EstrReali(r)(y) And (x = y Or Not Posizionali(r)) Then C += 1
+                        Next
+                    Next
+                    If C <= Soglie(r) Then
+                        TotC = -1
+                        Exit For
+                    End If
+                    TotC += C
+                Next
+                If TotC > SogliaTot Then
+                    Sequenze += 1
+                    For x As Integer = 0 To 4
+                        Dim Nv As Integer = ArchVirt(x)(i + 3)
+                        If Not ConMetX Or ListaMetX.Contains(Nv) Then VirtNum90StatNspia(Nv - 1) += TotC
+                    Next
+                End If
+            Next
+
+            ' Come in Elaborazione: media dei giri sulle simulazioni fatte.
+            NrLoop += Tentativi
+            LblMediaLoop.Text = (CDbl(NrLoop) / Sim).ToString
+            TB_Esiti.Text &= "  Simulazione " & Sim & " di " & NumSim & ", sequenze spia trovate: " & Sequenze & vbCrLf & vbCrLf
+
+            If Cbx3Sim.Checked Then
+                ' I migliori NupdowNum numeri di questa simulazione, scelti come in VisualizzaMiglioriN.
+                Dim Scelti As New List(Of Integer)
+                For I2 As Integer = 1 To CInt(NupdowNum.Value)
+                    Dim indxMaxNum As Integer = 0
+                    Dim maxNum As Long = 0
+                    For n As Integer = 1 To 90
+                        If VirtNum90StatNspia(n - 1) > maxNum And Not Scelti.Contains(n) Then
+                            maxNum = VirtNum90StatNspia(n - 1)
+                            indxMaxNum = n
+                        End If
+                    Next
+                    If indxMaxNum > 0 Then Scelti.Add(indxMaxNum)
+                Next
+                ' Restano solo i numeri scelti in ogni simulazione fatta finora.
+                If Sim = 1 Then
+                    lstNumpiùSimulazioni.AddRange(Scelti)
+                Else
+                    lstNumpiùSimulazioni.RemoveAll(Function(Ns) Not Scelti.Contains(Ns))
+                End If
+            End If
+        Next
+
+        BtnStopSimula.Visible = False
+        ProgressBar1.Value = 0
+        If Fermata Then
+            ' Un archivio virtuale a metà non resta per Click and Go ed Elaborazione.
+            AzzeraArchivioVirtuale()
+            LabelAvvisi.Text = " Hai fermato la simulazione."
+            TB_Esiti.Text &= "  Simulazione fermata." & vbCrLf
+        ElseIf Cbx3Sim.Checked Then
+            TB_Esiti.Text &= "  Numeri scelti in tutte le " & NumSim & " simulazioni :" & vbCrLf & vbCrLf
+            For Each Ns As Integer In lstNumpiùSimulazioni
+                TB_Esiti.Text &= "  " & Ns
+            Next
+            TB_Esiti.Text &= vbCrLf
+            LabelAvvisi.Text = " Simulazione conclusa. "
+        Else
+            VisualizzaMiglioriN(VirtNum90StatNspia)
+            LabelAvvisi.Text = " Simulazione conclusa. "
+        End If
+        Abilita(sender.text, "")
+
+    End Sub
+
+    Private Sub BtnStopSimula_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStopSimula.Click
+        ' La simulazione legge Pausa al passo successivo e si ferma.
+        Pausa = 2
+        Application.DoEvents()
+    End Sub
+
     Private Sub Cbx3Sim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cbx3Sim.Click
         ' Presets by NUDSim value; other values leave the fields unchanged. NumericUpDown.Value
         ' throws outside Minimum..Maximum, so the designer ranges must admit 200000, 500000 and
