@@ -473,10 +473,10 @@ Partial Public Class Form1
 
       Static LnHeight As Single = PrtFont.GetHeight(e.Graphics)
 
-      ' The quotient is rounded to Short: a 1000-pixel margin height with 14.5-pixel lines gives
-      ' 68.97, so 69.
+      ' MarginBounds are hundredths of an inch and Mono's print Graphics draws in points (72 an
+      ' inch), so the height is taken in points. Rounded to Short: 1000 * 0.72 / 14.5 gives 49.66, so 50.
       Static LinesPerPage As Short = _
-      (e.MarginBounds.Height / LnHeight)
+      (e.MarginBounds.Height * 0.72 / LnHeight)
 
       ' Count starts at 1 and the loop stops when it reaches LinesPerPage, so a page holds
       ' LinesPerPage - 1 lines: 60 gives 59.

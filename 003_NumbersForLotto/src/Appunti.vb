@@ -75,8 +75,9 @@ Public Class Appunti
         Static PrintFont As New Font("Times New Roman", 9)
         Static LineHeight As Single = PrintFont.GetHeight(e.Graphics)
         ' Static values are worked out on the first page only and kept for later print jobs.
-        ' Example: margin height 900 / line height 15 gives 60.
-        Static LineCount As Short = e.MarginBounds.Height / LineHeight
+        ' MarginBounds are hundredths of an inch and Mono's print Graphics draws in points (72 an
+        ' inch), so the height is taken in points. Example: 1250 * 0.72 / 15 gives 60.
+        Static LineCount As Short = e.MarginBounds.Height * 0.72 / LineHeight
         Dim CurrentLine As String
         Dim Counter As Short
         Dim yPos As Short
