@@ -11,8 +11,8 @@ Partial Public Class Form_Archivio
     ''' </summary>
     Private AnnoTxt, MeseTxt, GiornoTxt As String
 
-    Public LstEvidenziaN As List(Of Short)
-    Friend Colori As Dictionary(Of Short, Color)
+    Public LstEvidenziaN As New List(Of Short)
+    Friend Colori As New Dictionary(Of Short, Color)
 
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox

@@ -198,7 +198,6 @@ Partial Public Class Form_Archivio
     End Sub
 
     Private Sub BtnClear_Click(sender As Object, e As EventArgs) Handles BtnClear.Click
-        ' LstEvidenziaN must already be assigned before this runs.
         LstEvidenziaN.Clear()
         EvidenziaNumeri()
     End Sub

@@ -154,4 +154,12 @@ Public Module Ui
             End If
         Next
     End Sub
+
+    ''' <summary>The repository's stubs/ folder (stand-ins for Explorer, the browser, the archive server), put first on PATH.</summary>
+    Public Function Stubs() As String
+        Dim cartella = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs"))
+        Dim percorso = Environment.GetEnvironmentVariable("PATH")
+        If Not percorso.StartsWith(cartella & ":") Then Environment.SetEnvironmentVariable("PATH", cartella & ":" & percorso)
+        Return cartella
+    End Function
 End Module

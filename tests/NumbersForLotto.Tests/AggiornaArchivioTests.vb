@@ -1,0 +1,137 @@
+Imports System.Drawing
+Imports System.IO.Compression
+Imports System.Net
+Imports System.Net.Sockets
+
+Public Class AggiornaArchivioTests
+    ''' <summary>Lets the window thread run until the condition holds (at most 30 s).</summary>
+    Private Shared Sub Aspetta(fatto As Func(Of Boolean))
+        Ui.Esegui(Sub()
+                      Dim fine = DateTime.Now.AddSeconds(30)
+                      While Not fatto() AndAlso DateTime.Now < fine
+                          Ui.Attendi(100)
+                      End While
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InternetScaricaLArchivioZippatoEApreLaCartella()
+        Dim stubs = Ui.Stubs()
+        Dim f = Ui.Avvia()
+        Dim server = Process.Start(New ProcessStartInfo("python3", """" & Path.Combine(stubs, "archive-server.py") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Dim indirizzo = server.StandardOutput.ReadLine()
+            Dim zip = Path.Combine(Ui.Cartella, "scaricato.zip")
+            Ui.Esegui(Sub() f.BtnAggiornaInt.PerformClick())
+            Dim w = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Aggiorna_Archivio)
+            Ui.ScegliFile(zip)          ' where to save
+            Ui.Premi(DialogResult.OK)   ' "download completed"
+            Ui.ScegliFile(zip)          ' the file to unzip: OK opens the folder with explorer.exe
+            Ui.Esegui(Sub()
+                          w.TextBox1.Text = indirizzo
+                          w.Button1.PerformClick()
+                      End Sub)
+            Aspetta(Function() w.IsDisposed)
+
+            Assert.Contains(Ui.Messaggi, Function(m) m.StartsWith("Il Download è stato completato con successo!"))
+            Using archivio As New ZipArchive(File.OpenRead(zip)), testo As New StreamReader(archivio.GetEntry("storico01-oggi.txt").Open())
+                Assert.Equal(File.ReadAllText(Path.Combine(stubs, "..", "002_NumbersForLotto", "src", "Resources", "storico01-oggi.txt")), testo.ReadToEnd())
+            End Using
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InternetConIndirizzoRifiutatoMostraLErrore()
+        Dim f = Ui.Avvia()
+        Dim libera As New TcpListener(IPAddress.Loopback, 0)
+        libera.Start()
+        Dim porta = CType(libera.LocalEndpoint, IPEndPoint).Port
+        libera.Stop()
+        Ui.Esegui(Sub() f.BtnAggiornaInt.PerformClick())
+        Dim w = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Aggiorna_Archivio)
+        Ui.ScegliFile(Path.Combine(Ui.Cartella, "rifiutato.zip"))
+        Ui.Esegui(Sub()
+                      w.TextBox1.Text = "http://127.0.0.1:" & porta & "/storico01-oggi.zip"
+                      w.Button1.PerformClick()
+                  End Sub)
+        Aspetta(Function() w.Button1.Text = "Download Terminato")
+
+        Assert.Contains(Ui.Messaggi, Function(m) m.StartsWith("Errore! Il download non è stato completato!"))
+        Ui.Esegui(Sub() w.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ManualeSalvaLaNuovaEstrazioneIncollataEApreLaPaginaDeiRisultati()
+        Ui.Stubs()
+        Dim f = Ui.Avvia()
+        Ui.ScegliRuota(f, "Bari")
+        Dim conta = Ui.Esegui(Function() f.LstArchivio.Count)
+        Dim ultima = Ui.Esegui(Function() f.DataUltEstraz)
+        Dim nuovo = Path.Combine(Ui.Cartella, "nuova-estrazione.txt")
+        Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
+        Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
+        Try
+            Ui.Esegui(Sub()
+                          a.ButtonIndietro.PerformClick()
+                          Assert.Equal("32", a.TextBox1.Text)   ' first of Bari on 2022/07/19
+                          a.BtnNewEstraz.PerformClick()
+                          a.NumUpDownAnno.Value = 2022 : a.NumUpDownMese.Value = 7 : a.NumUpDownGiorno.Value = 23
+                          a.BtnIncollaEstrazioni.PerformClick()
+                          Clipboard.SetText("Bari 91 2 3 4 5" & vbCrLf & String.Join(" ", Enumerable.Range(6, 50)))
+                          a.IncollaToolStripMenuItem.PerformClick()
+                          a.ConfermaToolStripMenuItem.PerformClick()
+                      End Sub)
+            Ui.Premi(DialogResult.Yes)
+            Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
+            Assert.Contains(" Numero non valido, deve essere da 1 a 90 ", Ui.Messaggi)
+
+            Ui.Esegui(Sub() a.TextBox1.Text = "1")
+            Ui.Premi(DialogResult.Yes)
+            Ui.ScegliFile(nuovo)
+            Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
+            Dim righe = File.ReadAllLines(nuovo)
+            Assert.Equal(11, righe.Length)
+            Assert.Equal("2022/07/23_BA_1_2_3_4_5_", righe(0))
+            Assert.Equal("2022/07/23_RN_51_52_53_54_55_", righe(10))
+
+            Ui.Esegui(Sub() a.BtnOpBrowser.PerformClick())
+            Dim registro = Path.Combine(Ui.Cartella, "browser.log")
+            Aspetta(Function() File.Exists(registro))
+            Assert.Equal("http://www.lottomaticaitalia.it/lotto/risultatieconcorsi/estrazioni_ultime.html", File.ReadAllText(registro).Trim())
+        Finally
+            ' The other tests share the main window: take the new draw out of its lists again.
+            Ui.Esegui(Sub()
+                          a.Close()
+                          For Each lista In {f.LstArchivio, f.DataArchivio, f.RuoteArchivio, f.PrimoEstr, f.SecondoEstr, f.TerzoEstr, f.QuartoEstr, f.QuintoEstr}
+                              lista.RemoveRange(conta, lista.Count - conta)
+                          Next
+                          f.NumEstrazArch = conta
+                          f.DataUltEstraz = ultima
+                          f.TextBoxDataEstrazione.Text = ultima
+                      End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ManualeEvidenziaINumeriSceltiEClearLiToglie()
+        Dim f = Ui.Avvia()
+        Ui.ScegliRuota(f, "Bari")
+        Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
+        Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
+        Ui.Esegui(Sub()
+                      a.BtnEvidenziaN.PerformClick()
+                      Dim scelta = NumbersForLotto.My.MyProject.Forms.FormSelezionaNumeri
+                      scelta.Btn86.PerformClick()
+                      scelta.ButtonInserisci.PerformClick()
+                      scelta.Close()
+                      a.ButtonIndietro.PerformClick()
+                      a.ButtonAvanti.PerformClick()
+                      Assert.Equal(Color.Lime.ToArgb(), a.TextBox1.BackColor.ToArgb())   ' 86, first of Bari on 2022/07/21
+                      a.BtnClear.PerformClick()
+                      Assert.Equal(Color.White.ToArgb(), a.TextBox1.BackColor.ToArgb())
+                      a.Close()
+                  End Sub)
+    End Sub
+End Class
