@@ -10,13 +10,18 @@ Public Class PulsantiTests
         Return f
     End Function
 
+    ''' <summary>Elaborazione in Profess. mode with a low limit, so that it ends in seconds.</summary>
+    Private Shared Sub Elabora(f As Form1)
+        f.BtnPro.PerformClick()
+        f.TextBoxLimitePT.Text = "200"
+        f.BtnElabora.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub PiùSortitiScriveINumeriNegliAppunti()
         Dim f = Pronto()
         Dim testo = Ui.Esegui(Function()
-                                  f.BtnPro.PerformClick()
-                                  f.TextBoxLimitePT.Text = "200"
-                                  f.BtnElabora.PerformClick()
+                                  Elabora(f)
                                   MyProject.Forms.Appunti.TextBoxNotes.Clear()
                                   f.ButtonPiùSortiti.PerformClick()
                                   Return MyProject.Forms.Appunti.TextBoxNotes.Text
@@ -33,10 +38,9 @@ Public Class PulsantiTests
     Public Sub EsitiContaIPuntiNelleEstrazioniSeguenti()
         Dim f = Pronto()
         Dim testo = Ui.Esegui(Function()
-                                  f.BtnCG.PerformClick()
+                                  Elabora(f)
+                                  f.ButtonPiùSortiti.PerformClick()
                                   f.TextBoxDataEstrazione.Text = "2022/06/30"
-                                  f.BtnMetodoX.PerformClick()
-                                  f.BtnPro.PerformClick()
                                   MyProject.Forms.Appunti.TextBoxNotes.Clear()
                                   f.ButtonEsiti.PerformClick()
                                   Return MyProject.Forms.Appunti.TextBoxNotes.Text
