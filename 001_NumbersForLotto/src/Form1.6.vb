@@ -523,6 +523,7 @@ Partial Public Class Form1
             TabStatistiche.ListBoxN90.Items.Add(vN)
         Next
         TabStatistiche.Text = " Lista sortite dei 90 numeri "
+        TabStatistiche.ListViewStat.Visible = False
         TabStatistiche.Show()
     End Sub
 

@@ -27,9 +27,9 @@ Partial Public Class Form1
 
         If BtnStatistica.Enabled = True Then
 
-            ' Items(I - 1) below points at the row just added only if ListViewStat holds no rows
-            ' before this loop.
+            ' ListViewStat is emptied first, so Items(I - 1) below points at the row just added.
             TabStatistiche.ListBoxN90.Items.Clear()
+            TabStatistiche.ListViewStat.Items.Clear()
             TabStatistiche.ToolTipInfo.Active = False
             TabStatistiche.Text = " Lista Statistica dei 90 numeri,( numeri spia, Ritardi, Frequenze).     .::. by Esempio .::.     Ruota di:  " & RitornaNomeRuota(Ruota)
 

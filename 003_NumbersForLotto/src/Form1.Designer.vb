@@ -1571,7 +1571,6 @@ Partial Class Form1
         Me.GrBoxSim.TabStop = False
         Me.GrBoxSim.Text = "Parametri"
         Me.ToolTipInfo.SetToolTip(Me.GrBoxSim, "Parametri della simulazione")
-        Me.GrBoxSim.Visible = False
         '
         'NupD_Cicli
         '

@@ -154,4 +154,12 @@ Public Module Ui
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Raises a mouse event (OnClick, OnDoubleClick) on a control that has no PerformClick, such as
+    ''' a check box, a label or a text box, as a person's click does. Call it inside Esegui.
+    ''' </summary>
+    Public Sub Clic(c As Control, Optional evento As String = "OnClick")
+        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 End Module

@@ -1,0 +1,35 @@
+Public Class AppuntiTests
+    <Fact>
+    Public Sub AppuntiSalvaCancellaRiapreCambiaFontEStaInPrimoPiano()
+        Dim f = Ui.Avvia()
+        Ui.ScegliRuota(f, "Bari")
+        Dim nome = Path.Combine(Ui.Cartella, "appunti.txt")
+        Ui.ScegliFile(nome)
+        Ui.ScegliFile(nome)
+        Ui.Rispondi(Sub(d)
+                        ' Font size 14 and colour Red, then OK.
+                        Dim dimensioni = Ui.Controlli(d).OfType(Of ListBox)().First(Function(l) l.Items.Cast(Of Object).Any(Function(x) x.ToString() = "14"))
+                        dimensioni.SelectedItem = dimensioni.Items.Cast(Of Object).First(Function(x) x.ToString() = "14")
+                        Dim colori = Ui.Controlli(d).OfType(Of ComboBox)().First(Function(c) c.GetType().Name = "ColorComboBox")
+                        colori.SelectedItem = colori.Items.Cast(Of Object).First(Function(x) x.ToString() = "Red")
+                        Ui.Controlli(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                    End Sub)
+        Dim r = Ui.Esegui(Function()
+                              f.BtnPro.PerformClick()
+                              f.ButtonAppunti.PerformClick()
+                              Dim a = NumbersForLotto.My.MyProject.Forms.Appunti
+                              a.TextBoxNotes.Text = "Bari 7 23 45"
+                              a.ButtonSalva.PerformClick()
+                              a.ButtonCancella.PerformClick()
+                              Dim s = "[" & a.TextBoxNotes.Text & "]"
+                              a.ButtonApri.PerformClick()
+                              s &= a.TextBoxNotes.Text
+                              a.ButtonFont.PerformClick()
+                              a.BtnTop.PerformClick()
+                              Return {s, a.TextBoxNotes.Font.Size & " " & a.TextBoxNotes.ForeColor.Name & " " & a.TopMost & " " & a.BtnTop.Text}
+                          End Function)
+        Assert.Equal("Bari 7 23 45" & Environment.NewLine, File.ReadAllText(nome))
+        Assert.Equal("[]Bari 7 23 45" & Environment.NewLine, r(0))
+        Assert.Equal("14 Red True TopOn", r(1))
+    End Sub
+End Class
