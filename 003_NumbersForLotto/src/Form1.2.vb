@@ -206,8 +206,9 @@ Partial Public Class Form1
   End Sub
 
   Private Sub TimerColori_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerColori.Tick
-    ' The wheel chosen last stays Gold until the next tick, then gets back its own colour.
-    FunCambiaColoriControls()
+    ' The wheel chosen last stays Gold, because InserisciData reloads the Gold wheel when the date
+    ' changes. Only while the labels show "." (numbers typed in, no wheel) it gets back its colour.
+    If Label3Ruota.Text = "." Then FunCambiaColoriControls()
   End Sub
 
   Private Sub BtnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnStop.Click
