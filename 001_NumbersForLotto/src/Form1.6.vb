@@ -25,6 +25,7 @@ Partial Public Class Form1
         ' ButtonRigenera.
         If flag Then
             Consenso = True
+            ButtonRigenera.Visible = True
             Call VisualizzaListe()
         End If
 

@@ -173,6 +173,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub BtnIndietro_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BtnIndietro.MouseDown
         TimerDataI.Interval = 1500
+        TimerDataI.Enabled = True
 
         DBindietro()
         InizializzaV()
@@ -195,6 +196,7 @@ Partial Public Class Form1
 
     Private Sub BtnAvanti_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BtnAvanti.MouseDown
         TimerDataA.Interval = 1500
+        TimerDataA.Enabled = True
 
         DBavanti()
         InizializzaV()

@@ -154,4 +154,17 @@ Public Module Ui
             End If
         Next
     End Sub
+
+    ''' <summary>Raises an event a person causes with the mouse (MouseDown, MouseUp, a text box Click) through the control's own On... method.</summary>
+    Public Sub Evento(c As Control, nome As String, Optional argomenti As EventArgs = Nothing)
+        GetType(Control).GetMethod("On" & nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(argomenti, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Presses Elaborazione and at once Stop, which frees the main window again (Inserisci Numeri, wheels).</summary>
+    Public Sub ElaboraEFerma(f As NumbersForLotto.Form1)
+        Esegui(Sub()
+                   f.BeginInvoke(New Action(Sub() f.BtnStop.PerformClick()))
+                   f.BtnElabora.PerformClick()
+               End Sub)
+    End Sub
 End Module
