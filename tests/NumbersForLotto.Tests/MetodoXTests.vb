@@ -19,7 +19,7 @@ Public Class MetodoXTests
         Dim f = Ui.Avvia()
         Dim r = MetodoXERisultati(f, "2022/07/09")
         Ui.Esegui(Sub()
-                      Ui.Clic(f.LblCa, "OnDoubleClick")
+                      Ui.Evento(f.LblCa, "DoubleClick")
                       r(2) &= "|" & f.LblBa.Text
                       f.InserisciData(f.DataArchivio.Count - 1)
                   End Sub)
@@ -47,10 +47,10 @@ Public Class MetodoXTests
         Dim r = Ui.Esegui(Function()
                               f.BtnCG.PerformClick()
                               f.NUDSim.Value = 7
-                              Ui.Clic(f.Cbx3Sim)
+                              Ui.Evento(f.Cbx3Sim, "Click")
                               Dim s = f.Cbx3Sim.Visible & " " & f.NumUpDownAV.Value & " " & f.NupDperc.Value
                               f.NUDSim.Value = 4
-                              Ui.Clic(f.Cbx3Sim)
+                              Ui.Evento(f.Cbx3Sim, "Click")
                               Return s & " " & f.NumUpDownAV.Value & " " & f.Cbx3Sim.Checked
                           End Function)
         Assert.Equal("True 200000 57 500000 False", r)

@@ -62,7 +62,7 @@ Public Class PulsantiTests
         Assert.StartsWith("1  2020/01/02" & vbTab & "BA", Ui.Esegui(Function() CStr(lista.Items(0))))
         Dim data = Ui.Esegui(Function()
                                  lista.SelectedIndex = 110
-                                 Ui.Clic(lista, "OnDoubleClick")
+                                 Ui.Evento(lista, "DoubleClick")
                                  Return f.TextBoxDataEstrazione.Text
                              End Function)
         Assert.Equal("2020/01/25", data)

@@ -6,7 +6,7 @@ Public Class Sortite90Tests
         Ui.Scrivi("100")
         Dim w = Ui.Esegui(Function()
                               f.BtnPro.PerformClick()
-                              Ui.Clic(f.TextBoxLimitePT)
+                              Ui.Evento(f.TextBoxLimitePT, "Click")
                               f.BtnElabora.PerformClick()
                               ' The statistics table is left open, as a person might.
                               f.BtnStatistica.PerformClick()

@@ -163,11 +163,16 @@ Public Module Ui
         Return cartella
     End Function
 
-    ''' <summary>
-    ''' Raises a mouse event (OnClick, OnDoubleClick) on a control that has no PerformClick, such as
-    ''' a check box, a label or a text box, as a person's click does. Call it inside Esegui.
-    ''' </summary>
-    Public Sub Clic(c As Control, Optional evento As String = "OnClick")
-        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    ''' <summary>Raises an event a person causes with the mouse (MouseDown, MouseUp, a text box Click) through the control's own On... method.</summary>
+    Public Sub Evento(c As Control, nome As String, Optional argomenti As EventArgs = Nothing)
+        GetType(Control).GetMethod("On" & nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(argomenti, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Presses Elaborazione and at once Stop, which frees the main window again (Inserisci Numeri, wheels).</summary>
+    Public Sub ElaboraEFerma(f As NumbersForLotto.Form1)
+        Esegui(Sub()
+                   f.BeginInvoke(New Action(Sub() f.BtnStop.PerformClick()))
+                   f.BtnElabora.PerformClick()
+               End Sub)
     End Sub
 End Module
