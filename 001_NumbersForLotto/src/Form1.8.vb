@@ -24,8 +24,8 @@ Partial Public Class Form1
         Dim ContuRuota As Short = -1
 
         Dim j, k, kk As Short
-        ' lstNumScelti must hold at least NTs numbers. lstNumScelti2 is also read up to index NTs
-        ' - 1, but only lstNumScelti is checked here.
+        ' lstNumScelti must hold at least NTs numbers. lstNumScelti2 is read up to NTs numbers, or
+        ' as many as it holds.
         If NTs > lstNumScelti.Count Then
             Exit Sub
         End If
@@ -90,7 +90,7 @@ Partial Public Class Form1
                                 strNr += " " + CStr(Pass(n1))
                             End If
                         Next
-                        For kk = 0 To NTs - 1  '  Conta i numeri della statistica usciti alla ContuRuota.
+                        For kk = 0 To Math.Min(NTs, lstNumScelti2.Count) - 1  '  Conta i numeri della statistica usciti alla ContuRuota.
                             If Pass(n1) = lstNumScelti2(kk) Then
                                 strNrStatistica += " " + CStr(Pass(n1))
                             End If

@@ -58,10 +58,18 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>The program's own start: the default instance of Form1, shown, as its Main does.</summary>
+    ''' <summary>
+    ''' The program's own start: the default instance of Form1, shown, as its Main does. Each test
+    ''' starts here: answers left by an earlier test are dropped, and once the archive is loaded the
+    ''' date goes back to its last draw.
+    ''' </summary>
     Public Function Avvia() As NumbersForLotto.Form1
+        SyncLock Risposte
+            Risposte.Clear()
+        End SyncLock
         Return Esegui(Function()
                           Dim f = NumbersForLotto.My.MyProject.Forms.Form1
+                          If f.DataArchivio.Count > 0 Then f.TextBoxDataEstrazione.Text = f.DataArchivio.Last()
                           If Not f.Visible Then
                               Cartella = Path.Combine(Path.GetTempPath(), "nfl-" & Guid.NewGuid().ToString("N"))
                               Directory.CreateDirectory(Cartella)
@@ -149,7 +157,9 @@ Public Module Ui
                 Try
                     If risposta Is Nothing Then Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel)) Else risposta(f)
                 Catch ex As Exception
+                    ' A wrong answer closes the dialog, so that the next tests are not left waiting.
                     System.Console.Error.WriteLine("ERR " & ex.ToString())
+                    Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel))
                 End Try
             End If
         Next
