@@ -579,24 +579,7 @@ uscita:
 
         Dim Data = TextBoxDataEstrazione.Text
         Dim Ruota = Label3Ruota.Text
-        Dim NomeRuota = RitornaNomeRuota(Ruota)
-
-        ' Come Click and Go, ogni ricerca comincia un resoconto nuovo.
-        TB_Esiti.Text = "          Programma Numbers_for_Lotto_" & NumeroVersione & " per il gioco del Lotto, by Esempio "
-        TB_Esiti.Text &= vbCrLf & vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Oggi in data : " & My.Computer.Clock.LocalTime.ToLongDateString & "  alle Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString()
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Per la Ruota di________ " & NomeRuota & " ___________ "
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Dall'ultima estrazione del____  " & Data & " ____"
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Ricerca delle migliori " & NupDnCinquine.Value & " cinquine su " & NumUpDownNumC.Value & " generate :"
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-
-        If Data = "Anno/Mese/Giorno" Or NomeRuota = "" Then
-            TB_Esiti.Text &= " Non hai ancora scelto la Ruota !  ========>>>>>>> "
-            Exit Sub
-        End If
+        If Not IntestaResoconto(Data, Ruota, "  Ricerca delle migliori " & NupDnCinquine.Value & " cinquine su " & NumUpDownNumC.Value & " generate :") Then Exit Sub
 
         Disabilita(sender.text, "")
         LabelAvvisi.Text = " Ricerca delle migliori cinquine... "
@@ -674,23 +657,7 @@ uscita:
 
         Dim Data = TextBoxDataEstrazione.Text
         Dim Ruota = Label3Ruota.Text
-        Dim NomeRuota = RitornaNomeRuota(Ruota)
-
-        TB_Esiti.Text = "          Programma Numbers_for_Lotto_" & NumeroVersione & " per il gioco del Lotto, by Esempio "
-        TB_Esiti.Text &= vbCrLf & vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Oggi in data : " & My.Computer.Clock.LocalTime.ToLongDateString & "  alle Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString()
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Per la Ruota di________ " & NomeRuota & " ___________ "
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Dall'ultima estrazione del____  " & Data & " ____"
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-        TB_Esiti.Text &= "  Simulazione di " & NumUpDownAV.Value & " estrazioni dalle ultime " & NupD_Cicli.Value & " x 18 estrazioni reali :"
-        TB_Esiti.Text &= vbCrLf & vbCrLf
-
-        If Data = "Anno/Mese/Giorno" Or NomeRuota = "" Then
-            TB_Esiti.Text &= " Non hai ancora scelto la Ruota !  ========>>>>>>> "
-            Exit Sub
-        End If
+        If Not IntestaResoconto(Data, Ruota, "  Simulazione di " & NumUpDownAV.Value & " estrazioni dalle ultime " & NupD_Cicli.Value & " x 18 estrazioni reali :") Then Exit Sub
 
         Disabilita(sender.text, "")
         BtnStopSimula.Visible = True
@@ -845,6 +812,29 @@ uscita:
         Pausa = 2
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' Come Click and Go, ogni ricerca comincia un resoconto nuovo in TB_Esiti, con la riga
+    ''' Ricerca; False, dopo l'avviso, se non è ancora scelta la ruota.
+    ''' </summary>
+    Private Function IntestaResoconto(ByVal Data As String, ByVal Ruota As String, ByVal Ricerca As String) As Boolean
+        Dim NomeRuota = RitornaNomeRuota(Ruota)
+        TB_Esiti.Text = "          Programma Numbers_for_Lotto_" & NumeroVersione & " per il gioco del Lotto, by Esempio "
+        TB_Esiti.Text &= vbCrLf & vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Oggi in data : " & My.Computer.Clock.LocalTime.ToLongDateString & "  alle Ore  " & My.Computer.Clock.LocalTime.ToLongTimeString()
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Per la Ruota di________ " & NomeRuota & " ___________ "
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= "  Dall'ultima estrazione del____  " & Data & " ____"
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        TB_Esiti.Text &= Ricerca
+        TB_Esiti.Text &= vbCrLf & vbCrLf
+        If Data = "Anno/Mese/Giorno" Or NomeRuota = "" Then
+            TB_Esiti.Text &= " Non hai ancora scelto la Ruota !  ========>>>>>>> "
+            Return False
+        End If
+        Return True
+    End Function
 
     Private Sub Cbx3Sim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cbx3Sim.Click
         ' Presets by NUDSim value; other values leave the fields unchanged. NumericUpDown.Value
