@@ -4,6 +4,8 @@ Public Class MetodoXTests
         Ui.ScegliRuota(f, "Bari")
         Return Ui.Esegui(Function()
                              f.InserisciData(f.DataArchivio.LastIndexOf(data))
+                             ' As a change of date does: MetodoX shows again after a Click and Go.
+                             f.InizializzaV()
                              f.BtnCG.PerformClick()
                              f.BtnMetodoX.PerformClick()
                              Dim esiti = f.TB_Esiti.Text & "|" & f.LblBa.Text & "|" & f.BtnRisultati.Visible
