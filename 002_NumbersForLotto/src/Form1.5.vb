@@ -531,7 +531,6 @@ Partial Public Class Form1
 
             Dim Ruotatx As String = Label1Ruota.Text
             Dim DataEstrazine As String = TextBoxDataEstrazione.Text
-            Dim NupUP As Short = NupdowNum.Value
 
             Mtdo = "Elaborazione"
 
