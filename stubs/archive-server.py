@@ -4,8 +4,13 @@ import http.server, io, os, sys, zipfile
 
 archivio = os.path.join(os.path.dirname(os.path.abspath(__file__)), "..", "002_NumbersForLotto", "src", "Resources", "storico01-oggi.txt")
 buffer = io.BytesIO()
+with open(archivio, "rb") as f:
+    testo = f.read()
+# Ends with a line break, as the program's first start writes the archive, so a draw appended later starts a line of its own.
+if not testo.endswith(b"\n"):
+    testo += b"\r\n"
 with zipfile.ZipFile(buffer, "w", zipfile.ZIP_DEFLATED) as z:
-    z.write(archivio, "storico01-oggi.txt")
+    z.writestr("storico01-oggi.txt", testo)
 dati = buffer.getvalue()
 
 

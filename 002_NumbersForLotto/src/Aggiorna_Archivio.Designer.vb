@@ -51,7 +51,7 @@ Partial Class Aggiorna_Archivio
         Me.Label5.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label5.Location = New System.Drawing.Point(152, 165)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(114, 12)
+        Me.Label5.Size = New System.Drawing.Size(114, 16)
         Me.Label5.TabIndex = 17
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -69,7 +69,7 @@ Partial Class Aggiorna_Archivio
         Me.Label4.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.Label4.Location = New System.Drawing.Point(152, 142)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(114, 12)
+        Me.Label4.Size = New System.Drawing.Size(114, 16)
         Me.Label4.TabIndex = 15
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -78,7 +78,7 @@ Partial Class Aggiorna_Archivio
         Me.Label3.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label3.Location = New System.Drawing.Point(152, 119)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(114, 12)
+        Me.Label3.Size = New System.Drawing.Size(114, 16)
         Me.Label3.TabIndex = 14
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '

@@ -187,6 +187,9 @@ Partial Public Class Form1
             OPD.Filter = " Files di Testo, storico01-oggi|*.txt"
             OPD.Title = " Devi aprire il File.txt    ---->>>    storico01-oggi... "
             OPD.InitialDirectory = "C:\Archivio_Estrazioni_NforLotto"
+            ' The dialog, like the message in IserisciDati, keeps the mouse-up from a held < >.
+            TimerDataI.Enabled = False
+            TimerDataA.Enabled = False
 
             If OPD.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
@@ -194,6 +197,9 @@ Partial Public Class Form1
 
                 Dim Riga As String
                 LstArchivio.Clear()
+                For Each Lista In {DataArchivio, RuoteArchivio, PrimoEstr, SecondoEstr, TerzoEstr, QuartoEstr, QuintoEstr}
+                    Lista.Clear()
+                Next
                 ' Conta starts at -1, so after reading it is the index of the last stored draw and
                 ' Conta + 1 is the number of accepted lines. Because it is a Short, counting past
                 ' 32767 accepted lines overflows.
@@ -417,6 +423,9 @@ Partial Public Class Form1
             ' Clearing the archive when fewer than three draws are found makes the next load ask
             ' for the file again.
             LstArchivio.Clear()
+            ' The message keeps the mouse-up from a held < >, so the repeat stops here.
+            TimerDataI.Enabled = False
+            TimerDataA.Enabled = False
             MsgBox(" Dati immessi non validi ", vbInformation)
         End If
 

@@ -437,7 +437,7 @@ Partial Public Class Form1
       If FileStampaRTB.ShowDialog = Windows.Forms.DialogResult.OK Then
 
          ' Kept in a field because PrintFile_PrintPage runs once per page and goes on reading
-         ' where the last page stopped. It is closed there at end of file.
+         ' where the last page stopped. It is closed there at end of file, or below on Cancel.
          Reader = New StreamReader(FileStampaRTB.FileName)
 
          If PrintDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -452,6 +452,8 @@ Partial Public Class Form1
 
             PrintDoc.Print()
 
+         Else
+            Reader.Close()
          End If
 
       End If

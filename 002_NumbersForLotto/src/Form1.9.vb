@@ -667,10 +667,6 @@ uscita:
         ' LstStatEstrazFreq90n: tutti i numeri delle ultime NupD_Cicli × 18 estrazioni della ruota;
         ' LstPrimoEstrRuota … LstQuintoEstRuota: quelli usciti in ciascuna posizione.
         FunStatFreq90n100C(Ruota, Data)
-        ' Con CbxMetX prendono punti solo i numeri che sceglie la ricerca statistica del MetodoX.
-        Dim ConMetX As Boolean = CbxMetX.Checked
-        Dim ListaMetX As New List(Of Integer)
-        If ConMetX Then ListaMetX = StatisticheNscelti(Ruota, Data, Nothing)
 
         Dim ListePos() As List(Of Integer) = {LstPrimoEstrRuota, LstSecondoEsRuota, LstTerzoEstrRuota, LstQuartoEstRuota, LstQuintoEstRuota}
         Dim ArchVirt() As List(Of Integer) = {ArchVirtPrimoEstr, ArchVirtSecondoEs, ArchVirtTerzoEstr, ArchVirtQuartoEst, ArchVirtQuintoEst}
@@ -752,7 +748,7 @@ uscita:
                     Sequenze += 1
                     For x As Integer = 0 To 4
                         Dim Nv As Integer = ArchVirt(x)(i + 3)
-                        If Not ConMetX Or ListaMetX.Contains(Nv) Then VirtNum90StatNspia(Nv - 1) += TotC
+                        VirtNum90StatNspia(Nv - 1) += TotC
                     Next
                 End If
             Next

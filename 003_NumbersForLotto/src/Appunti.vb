@@ -108,7 +108,7 @@ Public Class Appunti
     Private Sub ButtonFont_Click(sender As System.Object, e As System.EventArgs) Handles ButtonFont.Click
         FontDialog1.ShowColor = True
         If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            TextBoxNotes.Font = FontDialog1.Font
+            TextBoxNotes.Font = New Font(FontDialog1.Font, FontDialog1.Font.Style)
             TextBoxNotes.ForeColor = FontDialog1.Color
         End If
     End Sub

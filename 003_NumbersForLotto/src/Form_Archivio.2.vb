@@ -408,7 +408,7 @@ Partial Public Class Form_Archivio
                 d.Filter = " Files di Testo, storico01-oggi|*.txt"
                 d.Title = "Salva estrazione in File.txt   ---->>>  storico01-oggi...... "
                 d.InitialDirectory = "C:\Archivio_Estrazioni_NforLotto"
-                d.FileName = Form1.NomeArchivio
+                d.FileName = IO.Path.GetFileName(Form1.NomeArchivio)
 
                 If d.ShowDialog() = DialogResult.OK Then
 

@@ -470,6 +470,10 @@ Codainteressata:
             Case "RN"
                 Form1.LblNz.Text = nT
         End Select
+        ' Under Mono a label that was empty comes back behind the wheel buttons, so it is brought to the front.
+        For Each Lbl In {Form1.LblBa, Form1.LblCa, Form1.LblFi, Form1.LblGe, Form1.LblMi, Form1.LblNa, Form1.LblPa, Form1.LblRm, Form1.LblTo, Form1.LblVn, Form1.LblNz}
+            Lbl.BringToFront()
+        Next
 
     End Sub
 

@@ -14,6 +14,14 @@ Public Class AggiornaArchivioTests
                   End Sub)
     End Sub
 
+    ''' <summary>Whether the label shows its text: pixels drawn in another colour than its background.</summary>
+    Private Shared Function Disegnata(l As Label) As Boolean
+        Using b As New Bitmap(l.Width, l.Height)
+            l.DrawToBitmap(b, New Rectangle(0, 0, l.Width, l.Height))
+            Return Enumerable.Range(0, l.Width * l.Height).Any(Function(i) b.GetPixel(i Mod l.Width, i \ l.Width).ToArgb() <> l.BackColor.ToArgb())
+        End Using
+    End Function
+
     <Fact>
     Public Sub InternetScaricaLArchivioZippatoEApreLaCartella()
         Dim stubs = Ui.Stubs()
@@ -25,7 +33,11 @@ Public Class AggiornaArchivioTests
             Ui.Esegui(Sub() f.BtnAggiornaInt.PerformClick())
             Dim w = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Aggiorna_Archivio)
             Ui.ScegliFile(zip)          ' where to save
-            Ui.Premi(DialogResult.OK)   ' "download completed"
+            Dim cifre As String = Nothing
+            Ui.Rispondi(Sub(m)          ' "download completed": total, downloaded and percentage are shown
+                            cifre = String.Join("|", {w.Label3, w.Label4, w.Label5}.Select(Function(l) l.Text & " " & Disegnata(l)))
+                            m.DialogResult = DialogResult.OK
+                        End Sub)
             Ui.ScegliFile(zip)          ' the file to unzip: OK opens the folder with explorer.exe
             Ui.Esegui(Sub()
                           w.TextBox1.Text = indirizzo
@@ -34,8 +46,10 @@ Public Class AggiornaArchivioTests
             Aspetta(Function() w.IsDisposed)
 
             Assert.Contains(Ui.Messaggi, Function(m) m.StartsWith("Il Download è stato completato con successo!"))
+            Assert.Matches("^[\d.,]+ MB True\|[\d.,]+ MB True\|100% True$", cifre)
+            ' The archive ends with a line break, as the first start writes it, so a new draw starts its own line.
             Using archivio As New ZipArchive(File.OpenRead(zip)), testo As New StreamReader(archivio.GetEntry("storico01-oggi.txt").Open())
-                Assert.Equal(File.ReadAllText(Path.Combine(stubs, "..", "002_NumbersForLotto", "src", "Resources", "storico01-oggi.txt")), testo.ReadToEnd())
+                Assert.Equal(File.ReadAllText(Path.Combine(stubs, "..", "002_NumbersForLotto", "src", "Resources", "storico01-oggi.txt")) & vbCrLf, testo.ReadToEnd())
             End Using
         Finally
             server.Kill()
@@ -69,7 +83,8 @@ Public Class AggiornaArchivioTests
         Ui.ScegliRuota(f, "Bari")
         Dim conta = Ui.Esegui(Function() f.LstArchivio.Count)
         Dim ultima = Ui.Esegui(Function() f.DataUltEstraz)
-        Dim nuovo = Path.Combine(Ui.Cartella, "nuova-estrazione.txt")
+        Dim archivio = File.ReadAllBytes(Ui.FileArchivio)
+        Dim righePrima = File.ReadAllLines(Ui.FileArchivio).Length
         Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
         Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
         Try
@@ -89,9 +104,12 @@ Public Class AggiornaArchivioTests
 
             Ui.Esegui(Sub() a.TextBox1.Text = "1")
             Ui.Premi(DialogResult.Yes)
-            Ui.ScegliFile(nuovo)
+            ' Saved under the name the dialog offers; pressed after this answer returns, so the
+            ' "replace the file?" question that follows is answered too (OK: the draws are appended).
+            Ui.Rispondi(Sub(d) d.BeginInvoke(New MethodInvoker(Sub() d.AcceptButton.PerformClick())))
             Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
-            Dim righe = File.ReadAllLines(nuovo)
+            Assert.Contains(" Nuova Estrazione Salvata ", Ui.Messaggi)
+            Dim righe = File.ReadAllLines(Ui.FileArchivio).Skip(righePrima).ToArray()
             Assert.Equal(11, righe.Length)
             Assert.Equal("2022/07/23_BA_1_2_3_4_5_", righe(0))
             Assert.Equal("2022/07/23_RN_51_52_53_54_55_", righe(10))
@@ -101,7 +119,8 @@ Public Class AggiornaArchivioTests
             Aspetta(Function() File.Exists(registro))
             Assert.Equal("http://www.lottomaticaitalia.it/lotto/risultatieconcorsi/estrazioni_ultime.html", File.ReadAllText(registro).Trim())
         Finally
-            ' The other tests share the main window: take the new draw out of its lists again.
+            ' The other tests share the main window and the archive: take the new draw out of both again.
+            File.WriteAllBytes(Ui.FileArchivio, archivio)
             Ui.Esegui(Sub()
                           a.Close()
                           For Each lista In {f.LstArchivio, f.DataArchivio, f.RuoteArchivio, f.PrimoEstr, f.SecondoEstr, f.TerzoEstr, f.QuartoEstr, f.QuintoEstr}

@@ -15,6 +15,12 @@ Public Class AppuntiTests
                         colori.SelectedItem = colori.Items.Cast(Of Object).First(Function(x) x.ToString() = "Red")
                         Ui.Controlli(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                     End Sub)
+        Ui.Rispondi(Sub(d)
+                        ' Font again: style Bold, then Cancel.
+                        Dim stili = Ui.Controlli(d).OfType(Of ListBox)().First(Function(l) l.Items.Cast(Of Object).Any(Function(x) x.ToString() = "Bold"))
+                        stili.SelectedItem = stili.Items.Cast(Of Object).First(Function(x) x.ToString() = "Bold")
+                        Ui.Controlli(d).OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
+                    End Sub)
         Dim r = Ui.Esegui(Function()
                               f.BtnPro.PerformClick()
                               f.ButtonAppunti.PerformClick()
@@ -26,11 +32,14 @@ Public Class AppuntiTests
                               a.ButtonApri.PerformClick()
                               s &= a.TextBoxNotes.Text
                               a.ButtonFont.PerformClick()
+                              a.ButtonFont.PerformClick()
                               a.BtnTop.PerformClick()
-                              Return {s, a.TextBoxNotes.Font.Size & " " & a.TextBoxNotes.ForeColor.Name & " " & a.TopMost & " " & a.BtnTop.Text}
+                              ' The box keeps a font it can still draw with.
+                              Return {s, a.TextBoxNotes.Font.Size & " " & a.TextBoxNotes.Font.Bold & " " & (a.TextBoxNotes.Font.GetHeight() > 0) & " " &
+                                         a.TextBoxNotes.ForeColor.Name & " " & a.TopMost & " " & a.BtnTop.Text}
                           End Function)
         Assert.Equal("Bari 7 23 45" & Environment.NewLine, File.ReadAllText(nome))
         Assert.Equal("[]Bari 7 23 45" & Environment.NewLine, r(0))
-        Assert.Equal("14 Red True TopOn", r(1))
+        Assert.Equal("14 False True Red True TopOn", r(1))
     End Sub
 End Class

@@ -1,4 +1,17 @@
+Imports System.Drawing
+
 Public Class MetodoXTests
+    ''' <summary>Whether the label's red count is seen on the screen, above the wheel button it sits on.</summary>
+    Private Shared Function SiVede(l As Label) As Boolean
+        l.FindForm().BringToFront()
+        Ui.Attendi(300)
+        Dim r = l.RectangleToScreen(l.ClientRectangle)
+        Using b As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(b)
+            g.CopyFromScreen(r.Location, Point.Empty, r.Size)
+            Return Enumerable.Range(0, r.Width * r.Height).Any(Function(i) b.GetPixel(i Mod r.Width, i \ r.Width).ToArgb() = l.ForeColor.ToArgb())
+        End Using
+    End Function
+
     ''' <summary>Chooses Bari on the given date and presses MetodoX, then Risultati.</summary>
     Private Function MetodoXERisultati(f As NumbersForLotto.Form1, data As String) As String()
         Ui.ScegliRuota(f, "Bari")
@@ -8,7 +21,7 @@ Public Class MetodoXTests
                              f.InizializzaV()
                              f.BtnCG.PerformClick()
                              f.BtnMetodoX.PerformClick()
-                             Dim esiti = f.TB_Esiti.Text & "|" & f.LblBa.Text & "|" & f.BtnRisultati.Visible
+                             Dim esiti = f.TB_Esiti.Text & "|" & f.LblBa.Text & "|" & SiVede(f.LblBa) & "|" & f.BtnRisultati.Visible
                              Dim note = NumbersForLotto.My.MyProject.Forms.Appunti.TextBoxNotes
                              note.Text = ""
                              f.BtnRisultati.PerformClick()
@@ -26,7 +39,7 @@ Public Class MetodoXTests
                       f.InserisciData(f.DataArchivio.Count - 1)
                   End Sub)
         Assert.Contains(" Ricerca numerica col MetodoX:", r(0))
-        Assert.EndsWith("Totale numeri trovati: 10" & vbCrLf & vbCrLf & "|10|True", r(0))
+        Assert.EndsWith("Totale numeri trovati: 10" & vbCrLf & vbCrLf & "|10|True|True", r(0))
         Assert.Contains("Dalla Ruota di - Bari - e dalla data del - 2022/07/09", r(1))
         Assert.Contains("Numeri selezionati da verificare = 10", r(1))
         Assert.Contains(" Esito della  3^ estrazione, del 2022/07/16,  numeri usciti = 2  (  45 43 )", r(1))

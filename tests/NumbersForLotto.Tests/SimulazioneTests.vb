@@ -24,6 +24,25 @@ Public Class SimulazioneTests
     End Sub
 
     <Fact>
+    Public Sub ClickAndGoMostraIMiglioriNumeriDellaSimulazioneFattaConMetodoX()
+        Dim f = Ui.Avvia()
+        Ui.ScegliRuota(f, "Bari")
+        Dim testo = Ui.Esegui(Function()
+                                  f.InserisciData(f.DataArchivio.LastIndexOf("2022/06/23"))
+                                  f.BtnCG.PerformClick()
+                                  f.Cbx3Sim.Checked = False
+                                  f.CbxMetX.Checked = True
+                                  f.NumUpDownAV.Value = 500000
+                                  f.BtnSimula.PerformClick()
+                                  f.BtnAvvioCG.PerformClick()
+                                  f.CbxMetX.Checked = False
+                                  f.InserisciData(f.DataArchivio.Count - 1)
+                                  Return f.TB_Esiti.Text
+                              End Function)
+        Assert.Contains("  Dalla simulazione, i migliori ", testo)
+    End Sub
+
+    <Fact>
     Public Sub StopFermaLaSimulazioneInCorso()
         Dim f = Ui.Avvia()
         Ui.ScegliRuota(f, "Roma")

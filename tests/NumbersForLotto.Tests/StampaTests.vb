@@ -43,6 +43,20 @@ Public Class StampaTests
         Assert.Contains(Ui.Messaggi.Skip(visti), Function(m) m.Contains("manca.txt"))
     End Sub
 
+    <Fact>
+    Public Sub StampaAnnullataLasciaIlFileChiuso()
+        Dim f = Ui.Avvia()
+        Dim testo = Path.Combine(Ui.Cartella, "annullata.txt")
+        File.WriteAllText(testo, "riga")
+        Ui.ScegliFile(testo)
+        Ui.Premi(DialogResult.Cancel)
+        Ui.Esegui(Sub()
+                      f.BtnCG.PerformClick()
+                      f.BtnStampaRTB.PerformClick()
+                  End Sub)
+        Assert.DoesNotContain(testo, Comando("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd"))
+    End Sub
+
     ''' <summary>Prints a 150-line text through the button and reads the PDF back, one text file a page.</summary>
     Private Sub Stampa(nome As String, premi As Action)
         Dim testo = Path.Combine(Ui.Cartella, nome & ".txt")

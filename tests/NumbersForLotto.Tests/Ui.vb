@@ -89,11 +89,11 @@ Public Module Ui
     End Property
 
     ''' <summary>
-    ''' Presses a wheel button on the main window; the first time, the archive is opened from the
-    ''' file dialog in the archive folder, as a person would.
+    ''' Presses a wheel button on the main window; the first time, the archive is opened by its
+    ''' name from the file dialog, which starts in the archive folder, as a person would.
     ''' </summary>
     Public Sub ScegliRuota(f As NumbersForLotto.Form1, nome As String)
-        If Esegui(Function() f.LstArchivio.Count) = 0 Then ScegliFile(FileArchivio)
+        If Esegui(Function() f.LstArchivio.Count) = 0 Then ScegliFile(Path.GetFileName(FileArchivio))
         Esegui(Sub() Controlli(f).OfType(Of Button)().First(Function(b) b.Text = nome AndAlso b.Parent Is f.Panel3).PerformClick())
     End Sub
 
@@ -147,6 +147,8 @@ Public Module Ui
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso f.Visible AndAlso Not Visti.Contains(f) Then
                 Visti.Add(f)
+                ' A dialog shown again (a FontDialog keeps its window) is answered again.
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Visti.Remove(f)
                 Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If campo IsNot Nothing Then Messaggi.Add(CStr(campo.GetValue(f)))
                 Dim risposta As Action(Of Form) = Nothing
