@@ -283,9 +283,9 @@ Partial Public Class Form1
                     NomeArchivio = OPD.FileName
                     ' Only the default file at this fixed path is renamed. Any error here is shown
                     ' in a message box and loading carries on.
-                    If OPD.FileName = "C:\Archivio_Estrazioni_NforLotto\storico01-oggi.txt" Then
-                        My.Computer.FileSystem.RenameFile("storico01-oggi.txt", "storico01-oggi-" & NewData & ".txt")
-                        NomeArchivio = ("storico01-oggi-" & NewData & ".txt")
+                    If Path.GetFullPath(OPD.FileName) = Path.GetFullPath(Path.Combine("C:\Archivio_Estrazioni_NforLotto", "storico01-oggi.txt")) Then
+                        My.Computer.FileSystem.RenameFile(OPD.FileName, "storico01-oggi-" & NewData & ".txt")
+                        NomeArchivio = Path.Combine(Path.GetDirectoryName(OPD.FileName), "storico01-oggi-" & NewData & ".txt")
                     End If
 
                 Catch ex As Exception

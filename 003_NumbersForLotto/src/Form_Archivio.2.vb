@@ -494,13 +494,13 @@ Partial Public Class Form_Archivio
 
                 ' textx was read before the archive lists grew, so it names the file as it was
                 ' before this draw, while text1 carries the new last date. Slashes become hyphens
-                ' because they cannot appear in a file name. The old name has no folder, so it is
-                ' resolved against the current directory rather than the folder picked in the
-                ' dialog.
-                My.Computer.FileSystem.RenameFile("storico01-oggi-" & textx.Trim & ".txt", "storico01-oggi-" & text1.Trim & ".txt")
+                ' because they cannot appear in a file name. The old name is looked up in the
+                ' folder of the archive that was opened.
+                Dim Cartella As String = Path.GetDirectoryName(Form1.NomeArchivio)
+                My.Computer.FileSystem.RenameFile(Path.Combine(Cartella, "storico01-oggi-" & textx.Trim & ".txt"), "storico01-oggi-" & text1.Trim & ".txt")
                 ' Updated only after a successful rename; on failure NomeArchivio keeps the old
                 ' name.
-                Form1.NomeArchivio = "storico01-oggi-" & text1.Trim & ".txt"
+                Form1.NomeArchivio = Path.Combine(Cartella, "storico01-oggi-" & text1.Trim & ".txt")
 
             Catch ex As Exception
                 MsgBox(ex.Message & " é stato selezionato un archivio non previsto.", , Nothing)

@@ -75,6 +75,9 @@ Partial Public Class Form_Archivio
             If (ApriFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 Dim Archiviofile As New IO.StreamReader(ApriFileDialog.FileName)
                 Form1.LstArchivio.Clear()
+                For Each Lista In {Form1.DataArchivio, Form1.RuoteArchivio, Form1.PrimoEstr, Form1.SecondoEstr, Form1.TerzoEstr, Form1.QuartoEstr, Form1.QuintoEstr}
+                    Lista.Clear()
+                Next
                 ' Starts at -1, so after n accepted lines it equals n-1, the index of the last
                 ' date, and Conta + 1 is the count. Being Int16, it overflows past 32768 accepted
                 ' lines.
@@ -163,11 +166,11 @@ Partial Public Class Form_Archivio
 
                 Try
                     Form1.NomeArchivio = ApriFileDialog.FileName
-                    ' Only a file at exactly this path, with the same case, is renamed, to
+                    ' Only the default file of the archive folder, with the same case, is renamed, to
                     ' storico01-oggi-dd-mm-yyyy.txt. A failure is only shown, and loading goes on.
-                    If ApriFileDialog.FileName = "C:\Archivio_Estrazioni_NforLotto\storico01-oggi.txt" Then 'Se c'è il file attuale lo rinomino
-                        My.Computer.FileSystem.RenameFile("storico01-oggi.txt", "storico01-oggi-" & ConteggioCampi11 & ".txt")
-                        Form1.NomeArchivio = "storico01-oggi-" & ConteggioCampi11 & ".txt"
+                    If Path.GetFullPath(ApriFileDialog.FileName) = Path.GetFullPath(Path.Combine("C:\Archivio_Estrazioni_NforLotto", "storico01-oggi.txt")) Then 'Se c'è il file attuale lo rinomino
+                        My.Computer.FileSystem.RenameFile(ApriFileDialog.FileName, "storico01-oggi-" & ConteggioCampi11 & ".txt")
+                        Form1.NomeArchivio = Path.Combine(Path.GetDirectoryName(ApriFileDialog.FileName), "storico01-oggi-" & ConteggioCampi11 & ".txt")
                     End If
                 Catch ex As Exception
                     MsgBox(ex.Message)

@@ -83,7 +83,11 @@ Public Class AggiornaArchivioTests
         Ui.ScegliRuota(f, "Bari")
         Dim conta = Ui.Esegui(Function() f.LstArchivio.Count)
         Dim ultima = Ui.Esegui(Function() f.DataUltEstraz)
-        Dim archivio = File.ReadAllBytes(Ui.FileArchivio)
+        ' Opening the default archive named it by its last draw.
+        Dim nome = Ui.FileArchivio
+        Dim nomeArchivio = Ui.Esegui(Function() f.NomeArchivio)
+        Assert.Equal("storico01-oggi-2022-07-21.txt", Path.GetFileName(nome))
+        Dim archivio = File.ReadAllBytes(nome)
         Dim righePrima = File.ReadAllLines(Ui.FileArchivio).Length
         Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
         Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
@@ -109,6 +113,8 @@ Public Class AggiornaArchivioTests
             Ui.Rispondi(Sub(d) d.BeginInvoke(New MethodInvoker(Sub() d.AcceptButton.PerformClick())))
             Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
             Assert.Contains(" Nuova Estrazione Salvata ", Ui.Messaggi)
+            Assert.Equal("storico01-oggi-2022-07-23.txt", Path.GetFileName(Ui.FileArchivio))
+            Assert.DoesNotContain(Ui.Messaggi, Function(m) m.Contains("archivio non previsto"))
             Dim righe = File.ReadAllLines(Ui.FileArchivio).Skip(righePrima).ToArray()
             Assert.Equal(11, righe.Length)
             Assert.Equal("2022/07/23_BA_1_2_3_4_5_", righe(0))
@@ -120,9 +126,11 @@ Public Class AggiornaArchivioTests
             Assert.Equal("http://www.lottomaticaitalia.it/lotto/risultatieconcorsi/estrazioni_ultime.html", File.ReadAllText(registro).Trim())
         Finally
             ' The other tests share the main window and the archive: take the new draw out of both again.
-            File.WriteAllBytes(Ui.FileArchivio, archivio)
+            File.Delete(Ui.FileArchivio)
+            File.WriteAllBytes(nome, archivio)
             Ui.Esegui(Sub()
                           a.Close()
+                          f.NomeArchivio = nomeArchivio
                           For Each lista In {f.LstArchivio, f.DataArchivio, f.RuoteArchivio, f.PrimoEstr, f.SecondoEstr, f.TerzoEstr, f.QuartoEstr, f.QuintoEstr}
                               lista.RemoveRange(conta, lista.Count - conta)
                           Next
@@ -131,6 +139,27 @@ Public Class AggiornaArchivioTests
                           f.TextBoxDataEstrazione.Text = ultima
                       End Sub)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ManualeRileggeLArchivioAlPostoDiQuelloCaricato()
+        Dim f = Ui.Avvia()
+        Ui.ScegliRuota(f, "Bari")
+        Dim conta = Ui.Esegui(Function() f.DataArchivio.Count)
+        Dim clic As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        ' "<" from 2020/01/07 gives "Dati immessi non validi", which empties the archive list, so
+        ' Manuale asks for the archive again.
+        Ui.Esegui(Sub()
+                      f.InserisciData(f.DataArchivio.LastIndexOf("2020/01/07"))
+                      Ui.Evento(f.BtnIndietro, "MouseDown", clic)
+                      Ui.Evento(f.BtnIndietro, "MouseUp", clic)
+                  End Sub)
+        Ui.ScegliFile(Path.GetFileName(Ui.FileArchivio))
+        Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
+        Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
+        Dim visto = Ui.Esegui(Function() f.DataArchivio.Count & " " & f.QuintoEstr.Count)
+        Ui.Esegui(Sub() a.Close())
+        Assert.Equal(conta & " " & conta, visto)
     End Sub
 
     <Fact>

@@ -81,10 +81,10 @@ Public Module Ui
                       End Function)
     End Function
 
-    ''' <summary>The archive file written at the first start.</summary>
+    ''' <summary>The archive file written at the first start, under its name now (opening it renames it by its last date).</summary>
     Public ReadOnly Property FileArchivio As String
         Get
-            Return Path.Combine(Cartella, "C:\Archivio_Estrazioni_NforLotto", "storico01-oggi.txt")
+            Return Directory.GetFiles(Path.Combine(Cartella, "C:\Archivio_Estrazioni_NforLotto"), "storico01-oggi*.txt").Single()
         End Get
     End Property
 
