@@ -88,7 +88,7 @@ Public Class AggiornaArchivioTests
         Dim nomeArchivio = Ui.Esegui(Function() f.NomeArchivio)
         Assert.Equal("storico01-oggi-2022-07-21.txt", Path.GetFileName(nome))
         Dim archivio = File.ReadAllBytes(nome)
-        Dim righePrima = File.ReadAllLines(Ui.FileArchivio).Length
+        Dim righePrima = File.ReadAllLines(nome).Length
         Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
         Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
         Try
