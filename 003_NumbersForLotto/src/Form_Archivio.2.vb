@@ -205,9 +205,9 @@ Partial Public Class Form_Archivio
             Application.DoEvents()
 
             '------------------------------------------------------------
-            ' Memorizzo Data Estrazione per dopo la rinomina del file
+            ' Memorizzo Data Ultima Estrazione in archivio per dopo la rinomina del file
             '------------------------------------------------------------
-            Dim textx As String = Form1.TextBoxDataEstrazione.Text.Trim.Replace("/", "-")
+            Dim textx As String = Form1.DataUltEstraz.Trim.Replace("/", "-")
 
 
             '-------------------------------------------------------------------------------------------------------------------------
@@ -492,8 +492,8 @@ Partial Public Class Form_Archivio
 
             Try
 
-                ' textx was read before the archive lists grew, so it names the file as it was
-                ' before this draw, while text1 carries the new last date. Slashes become hyphens
+                ' textx is the archive's last date read before this draw was added, so it names
+                ' the file as it was, while text1 carries the new last date. Slashes become hyphens
                 ' because they cannot appear in a file name. The old name is looked up in the
                 ' folder of the archive that was opened.
                 Dim Cartella As String = Path.GetDirectoryName(Form1.NomeArchivio)

@@ -106,7 +106,12 @@ Public Class AggiornaArchivioTests
             Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
             Assert.Contains(" Numero non valido, deve essere da 1 a 90 ", Ui.Messaggi)
 
-            Ui.Esegui(Sub() a.TextBox1.Text = "1")
+            ' The main window shows an older date, as after "<" or Vedi Archivio: the archive is
+            ' still renamed from the name of its last draw.
+            Ui.Esegui(Sub()
+                          a.TextBox1.Text = "1"
+                          f.InserisciData(f.DataArchivio.LastIndexOf("2022/07/19"))
+                      End Sub)
             Ui.Premi(DialogResult.Yes)
             ' Saved under the name the dialog offers; pressed after this answer returns, so the
             ' "replace the file?" question that follows is answered too (OK: the draws are appended).
