@@ -23,10 +23,12 @@ Partial Public Class Form1
 
         Dim MyArry() As String = {"BA", "CA", "FI", "GE", "MI", "NA", "PA", "RM", "TO", "VE", "RN"}
 
+        LstBoxAmbi.Clear()   'tolgo i precedenti testi che sono elencati dentro
         For Each StrToTest As String In MyArry
             i = 0
-            ' TabEstr ends at the last row matching both code and date; with no match it keeps the
-            ' value from the previous code, 0 on the first.
+            TabEstr = -1
+            ' TabEstr ends at the last row matching both code and date; with no match it stays
+            ' -1 and the code is skipped.
             For Each element As String In RuoteArchivio
                 i = i + 1
                 'definiamo la costanza o meno di una data nell'archivio
@@ -36,10 +38,10 @@ Partial Public Class Form1
                     TabEstr = i - 1
                 End If
             Next
+            If TabEstr = -1 Then Continue For
             'Con qella data .. questa ruota
-            LstBoxAmbi.Clear()   'tolgo i precedenti testi che sono elencati dentro
-            ' The pair list is cleared once per code, so when the sub ends it holds only the pairs
-            ' for RN.
+            ' The pair list is cleared once before the codes, so when the sub ends it holds the pairs
+            ' of every wheel.
             Dim NForUnaRuota(4) As Integer
             Dim Estrazione(4) As Integer
 
