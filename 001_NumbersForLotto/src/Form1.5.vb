@@ -633,8 +633,9 @@ PartenzaFunzInizio:
 
                     ' After 1000 misses in a row the pass ends early. Positions not reached keep
                     ' the VetCoefic value they already had, which is 0 in the first pass. LimiteOn
-                    ' is cleared only by a hit.
+                    ' is cleared by a hit or when the pass ends early.
                     If LimiteOn = 1000 Then
+                        LimiteOn = 0
                         Cont2Ruo = Cont2Ruo + 1
                         Exit For
                     End If
@@ -1556,14 +1557,17 @@ PartenzaFunzInizio:
                 ProgressBar1.Value = NumeroT
 
                 ' Loops while Pausa is 0, polling every 250 ms. LimitePT is re-read so the target
-                ' can change during a pause, and non-numeric text makes CInt throw.
+                ' can change during a pause; non-numeric text keeps the previous value.
                 While True
 
                     Application.DoEvents()
 
                     If Pausa <> 0 Then Exit While
 
-                    LimitePT = CInt(TextBoxLimitePT.Text)
+                    Try
+                        LimitePT = CInt(TextBoxLimitePT.Text)
+                    Catch ex As InvalidCastException
+                    End Try
 
                     ProgressBar1.Maximum = LimitePT
                     LabeldiStato.Text = " Pausa "
