@@ -58,7 +58,7 @@ Partial Public Class Form1
                     End If
                 Next
 
-                If Contrep >= ContrepScelto - 1 Then
+                If Contrep >= ContrepScelto - 1 And Not (ListBoxCombRis.Items.Contains(NumH)) Then
                     ListBoxCombRis.Items.Add(NumH)
                     CountQ = CountQ + 1
                 End If
@@ -277,7 +277,7 @@ Partial Public Class Form1
 
             ' Base repeat threshold, scaled from the score limit. A limit of 50000 gives 130, and
             ' 100 gives 0.
-            tsu = CInt(TextBoxLimitePT.Text) * 130 / 50000
+            tsu = CLng(TextBoxLimitePT.Text) * 130 / 50000
 
             LabelAvvisi.Text = " Per favore attendi, sto cercando gli Ambi più ripetuti. "
             System.Windows.Forms.Application.DoEvents()
@@ -327,6 +327,7 @@ Partial Public Class Form1
 
                     ProgressBar1.Value = j
                 Next
+                snap = 0
 
                 ' Blanking every copy of this pass's winner makes the next pass find the next most
                 ' repeated pair. Blank entries are never counted as a run.
