@@ -202,7 +202,7 @@ Partial Public Class Form1
             open.InitialDirectory = "C:\Archivio_Estrazioni_NforLotto"
             If open.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                Dim objReader As New IO.StreamReader(open.FileName)
+                Using objReader As New IO.StreamReader(open.FileName)
                 ' Si inizia la lettura svuotando le liste
                 LstArchivio.Clear()
                 DataArchivio.Clear()
@@ -214,7 +214,7 @@ Partial Public Class Form1
                 QuintoEstr.Clear()
                 ' cont ends as the index of the last kept line, so cont + 1 is the count and
                 ' DataArchivio(cont) the date of the last line in the file.
-                Dim cont As Short = -1
+                Dim cont As Integer = -1
                 LabelAvvisi.Text = "Apertura del file in corso..."
                 ' DoEvents before and after the pause lets the label repaint; the form does not
                 ' respond during Sleep or the read loop.
@@ -285,6 +285,9 @@ Partial Public Class Form1
                 objReader.Dispose()
                 Application.DoEvents()
                 LabelAvvisi.Text = ("File aperto, righe combinazioni lette = " & CType(cont + 1, String))
+                If cont < 0 Then
+                    Exit Sub
+                End If
                 TextBoxDataEstrazione.Text = DataArchivio(cont)
                 'definiamo il N° totale delle estrazioni nell' archivio
                 NumEstrazArch = cont + 1
@@ -300,6 +303,7 @@ Partial Public Class Form1
                 If iManuale Then
                     InsRuota(Ruota)
                 End If
+                End Using
 
             End If
 
@@ -420,7 +424,7 @@ Partial Public Class Form1
     Private Sub ButtonVediArchivio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonVediArchivio.Click
         If LstArchivio.Count > 0 And Not Consenso3 Then
             Form3.ListBoxN90.Items.Clear()
-            Dim w As Short = 0
+            Dim w As Integer = 0
             For Each riga In LstArchivio
                 w = w + 1
                 Form3.ListBoxN90.Items.Add(CType(w, String) & "  " & riga)
@@ -429,7 +433,7 @@ Partial Public Class Form1
             Form3.Show()
             ' Mostriamo nella ListBox la data dell'estrazione Selezionata
             Dim nrx As String = TextBoxDataEstrazione.Text
-            Dim nik As Short = 0
+            Dim nik As Integer = 0
             ' Selects the first archive row with the shown date. Positions in DataArchivio and in
             ' the list box match only while every kept line has at least one separator.
             For Each Elemento In DataArchivio
