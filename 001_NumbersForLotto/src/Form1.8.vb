@@ -235,9 +235,9 @@ Partial Public Class Form1
                 LblCount.Text = CStr(Max_Num_Pu)
                 Application.DoEvents()
                 MaxRip_Num_Pu += 1
-                ValRip1 = 0
-                ' ValMaxRipet counts equal neighbours, so n copies give n - 1. It is not reset
-                ' between rounds.
+                ValRip1 = 0 : ValMaxRipet = 0
+                ' ValMaxRipet counts equal neighbours, so n copies give n - 1. It is reset at
+                ' the start of each round.
                 For i As Integer = 0 To lstAmbi.Count - 2
                     ValCorrAmbo = lstAmbi(i)
                     If ValCorrAmbo <> "" And _
@@ -250,26 +250,26 @@ Partial Public Class Form1
                     If ValMaxRipet > ValRip1 Then
                         ValRip1 = ValMaxRipet
                         If MaxRip_Num_Pu = 1 Then
-                            ' Ambi show ValMaxRipet without + 1. A pair drawn 4 times shows
-                            ' Sortito(3), while the other searches would show 4.
+                            ' Ambi show ValMaxRipet + 1. A pair drawn 4 times shows
+                            ' Sortito(4), like the other searches.
                             stringaNumPU1 = _
-                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet) + ") "
+                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet + 1) + ") "
                             AmboPU1 = ValCorrAmbo
                         End If
                         If MaxRip_Num_Pu = 2 Then
                             stringaNumPU2 = _
-                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet) + ") "
+                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet + 1) + ") "
                             AmboPU2 = ValCorrAmbo
                         End If
                         If MaxRip_Num_Pu = 3 Then
                             stringaNumPU3 = _
-                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet) + ") "
+                             ValCorrAmbo + "  Sortito(" + CStr(ValMaxRipet + 1) + ") "
                             AmboPU3 = ValCorrAmbo
                         End If
                         ' ArrayAmbiPU needs at least 18 slots. A slot is overwritten whenever a
                         ' longer run turns up, so it ends with the round's winner.
                         ArrayAmbiPU(MaxRip_Num_Pu - 1) = ValCorrAmbo + _
-                             "  Sortito(" + CStr(ValMaxRipet) + ") "
+                             "  Sortito(" + CStr(ValMaxRipet + 1) + ") "
                         stringaNumPU4 = ValCorrAmbo
                     End If
                     ProgressBar1.Value = i
