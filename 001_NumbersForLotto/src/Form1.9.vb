@@ -413,8 +413,8 @@ Partial Public Class Form1
                 Next x
 
             End If
-            ' The recent window is 66 draws of the wheel, counting back from A.
-            If Modulo = 66 Then
+            ' The recent window is 4 cycles of 18 draws of the wheel, counting back from A.
+            If Modulo = (4 * 18) Then
                 Exit For
             End If
 #End Region
@@ -669,6 +669,8 @@ Partial Public Class Form1
                 pd.DocumentName = IO.Path.GetFileName(OpenFileDialog2.FileName)
                 pd.Print()
 
+            Else
+                Reader.Close()
             End If
         End If
     End Sub
