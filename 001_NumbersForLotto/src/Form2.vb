@@ -28,9 +28,9 @@ Public Class Form2
         dialogo_salva.Filter = "File di testo|*.txt"
         If dialogo_salva.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim MyFile As New StreamWriter(dialogo_salva.FileName)
-            ' WriteLine adds a line break after the text, so each save adds one at the end of the
+            ' Write saves the text as it is, without adding a line break at the end of the
             ' file.
-            MyFile.WriteLine(TextBoxNotes.Text)
+            MyFile.Write(TextBoxNotes.Text)
             MyFile.Close()
         End If
     End Sub
@@ -54,6 +54,7 @@ Public Class Form2
         MyOpenFileDialog.Filter = "File di testo|*.txt"
         If MyOpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Reader = New StreamReader(MyOpenFileDialog.FileName)
+            Try
             If MyPrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 MyPrintDocument.PrinterSettings = MyPrintDialog.PrinterSettings
                 ' Each click builds a new PrintDocument, so the handler is attached only once per
@@ -62,6 +63,9 @@ Public Class Form2
                 MyPrintDocument.DocumentName = Path.GetFileName(MyOpenFileDialog.FileName)
                 MyPrintDocument.Print()
             End If
+            Finally
+                Reader.Close()
+            End Try
         End If
     End Sub
 
@@ -71,13 +75,13 @@ Public Class Form2
 
 
         Dim strRiga As String
-        ' These static values are computed on the first page this form ever prints and are reused
-        ' for later pages and later jobs, even if the printer or margins change.
+        ' The font is created on the first page this form ever prints and is reused for later
+        ' pages and later jobs; row height and lines per page are computed on every page.
         Static PrintFont As New Font("Times New Roman", 9)
-        Static RowHeight As Single = PrintFont.GetHeight(e.Graphics)
+        Dim RowHeight As Single = PrintFont.GetHeight(e.Graphics)
         ' A margin height of 900 and a row height of 15 give 60; the count starts at 1, so 59
         ' lines fit on a page.
-        Static RighePossibiliPerPagina As Short = CShort((e.MarginBounds.Height / RowHeight))
+        Dim RighePossibiliPerPagina As Short = CShort((e.MarginBounds.Height / RowHeight))
         Dim NumeroRigheInPagina As Short = 1
         Dim YPosition As Short = e.MarginBounds.Top
         e.Graphics.RenderingOrigin = New Point(e.MarginBounds.Left, e.MarginBounds.Top)
