@@ -53,7 +53,7 @@ Fine:
     Private Sub PrgComplete(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles TCP.DownloadFileCompleted
 
         ' A bar still at 0 counts as failure, even when no total size was reported.
-        If e.Cancelled = True Or ProgressBar1.Value = 0 Then
+        If e.Cancelled = True Or e.Error IsNot Nothing Or ProgressBar1.Value = 0 Then
             MessageBox.Show("Errore! Il download non è stato completato!" & vbCrLf & vbCrLf & "Verificare se la Linea di Rete è Connessa.", "Errore!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             MessageBox.Show("Il Download è stato completato con successo!" & vbCrLf & vbCrLf & "Ora puoi decomprimere L'Archivio zippato." & vbCrLf, "Download Completo", MessageBoxButtons.OK, MessageBoxIcon.Information)
