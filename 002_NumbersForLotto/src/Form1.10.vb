@@ -58,6 +58,12 @@ Partial Public Class Form1
 
         IndiceData = IndiceRuota
 
+        If IndiceRuota < 66 Then
+            TB_Esiti.Text &= " Estrazioni in archivio insufficienti per la ricerca !  ========>>>>>>> "
+            Abilita(sender.text, "")
+            Exit Sub
+        End If
+
         Dim DataEstrattaArch() As String = {"", "", "", "", "", "", ""}
 
         Dim xa As Integer = 0
