@@ -275,12 +275,13 @@ Partial Public Class Form1
 
         Dim num As Integer = 0
         Dim num1 As Integer = 0
+        Consenso = False
         While num1 < 5
             ' Val turns the typed text into a number: "12abc" gives 12, "45.6" rounds to 46, and
             ' empty, Cancel or non-numeric text give 0. Zero equals Nothing for an Integer, so any
             ' of these aborts the whole entry, leaving earlier numbers in the arrays and text
             ' boxes.
-            num = Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della prima combinazione :", " Inserimento manuale ", "", -1, -1))
+            num = Math.Min(Math.Max(Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della prima combinazione :", " Inserimento manuale ", "", -1, -1)), -1), 91)
             If num = Nothing Then
                 MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
@@ -316,7 +317,7 @@ Partial Public Class Form1
         num = 0
         num1 = 0
         While num1 < 5
-            num = Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della seconda combinazione :", " Inserimento manuale ", "", -1, -1))
+            num = Math.Min(Math.Max(Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della seconda combinazione :", " Inserimento manuale ", "", -1, -1)), -1), 91)
             If num = Nothing Then
                 MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
@@ -346,7 +347,7 @@ Partial Public Class Form1
         num = 0
         num1 = 0
         While num1 < 5
-            num = Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della terza combinazione :", " Inserimento manuale ", "", -1, -1))
+            num = Math.Min(Math.Max(Val(InputBox("Inserire Numero in posizione " & (num1 + 1) & " della terza combinazione :", " Inserimento manuale ", "", -1, -1)), -1), 91)
             If num = Nothing Then
                 MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
