@@ -23,7 +23,11 @@ Partial Public Class Form1
         Num = 0
 
         For i = 0 To 4
-            Num = comb1(i)
+            If comb1(i) Is Nothing OrElse IsNumeric(comb1(i)) Then
+                Num = comb1(i)
+            Else
+                Num = -1
+            End If
 
             If Num = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
@@ -62,7 +66,11 @@ Partial Public Class Form1
         Num = 0
 
         For i = 0 To 4
-            Num = comb2(i)
+            If comb2(i) Is Nothing OrElse IsNumeric(comb2(i)) Then
+                Num = comb2(i)
+            Else
+                Num = -1
+            End If
 
             If Num = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
@@ -96,7 +104,11 @@ Partial Public Class Form1
         Num = 0
 
         For i = 0 To 4
-            Num = comb3(i)
+            If comb3(i) Is Nothing OrElse IsNumeric(comb3(i)) Then
+                Num = comb3(i)
+            Else
+                Num = -1
+            End If
 
             If Num = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
