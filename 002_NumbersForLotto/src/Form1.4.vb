@@ -208,6 +208,7 @@ Partial Public Class Form1
 
             LoopIn += 1
             LoopIn2 += 1
+            LoopForz = 0
             Randomize()
 
             PassoOk = False
@@ -1453,7 +1454,10 @@ Partial Public Class Form1
             ' does not advance. The limit is re-read from the text box, but the checkpoint at
             ' 1134 keeps the original value.
             If Pausa = 0 Then
-               LimiteAsAmbo = CInt(Me.TextBoxLimitePT.Text)
+               Try
+                  LimiteAsAmbo = CInt(Me.TextBoxLimitePT.Text)
+               Catch ex As InvalidCastException
+               End Try
                ProgressBar1.Maximum = LimiteAsAmbo
                Me.LabeldiStato.Text = " Pausa "
                Me.BtnPausa.Text = ">"
