@@ -213,6 +213,9 @@ uscita:
         ' Collects seven dates one draw apart, treating each draw as 11 consecutive archive rows,
         ' one per code in VettRN. With PosUltima = 1000 the rows read are 1000, 989, ..., 934.
         ' PosUltima must be at least 66 or the loop indexes below zero.
+        If PosUltima < 11 * 6 Then
+            Exit Sub
+        End If
         For NucD = PosUltima To PosUltima - (11 * 6) Step -11
             DtArra(posArr) = DataArchivio(NucD)
             posArr += 1
