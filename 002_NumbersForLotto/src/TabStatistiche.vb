@@ -17,7 +17,9 @@ Public Class TabStatistiche
 
         ' Draw the text.
         If e.Index > -1 Then
-            e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, New SolidBrush(Color.FromArgb(0, 0, 0)), e.Bounds)
+            Using br As New SolidBrush(Color.FromArgb(0, 0, 0))
+                e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, br, e.Bounds)
+            End Using
         End If
 
 
@@ -29,11 +31,15 @@ Public Class TabStatistiche
         ' Repaints over the first text pass, so only the coloured pass below shows.
         e.DrawBackground()
         If Form1.Ritardi90Numeri(XX) > 25 And e.Index > -1 Then
-            e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, New SolidBrush(Color.FromArgb(192, 0, 0)), e.Bounds)
+            Using br As New SolidBrush(Color.FromArgb(192, 0, 0))
+                e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, br, e.Bounds)
+            End Using
 
         Else
             If e.Index > -1 Then
-                e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, New SolidBrush(Color.FromArgb(0, 0, 0)), e.Bounds)
+                Using br As New SolidBrush(Color.FromArgb(0, 0, 0))
+                    e.Graphics.DrawString((CType(sender, ListBox)).Items(e.Index).ToString(), e.Font, br, e.Bounds)
+                End Using
 
             End If
         End If
