@@ -292,15 +292,16 @@ Partial Public Class Form1
     Dim var As Short
     Dim nt As Short
     Dim i As Integer = 0
+    Consenso = False
     Do
       ' Val gives 0 for Cancel, an empty box or a non-numeric start, which aborts below. "12abc"
       ' becomes 12. A decimal is rounded by CInt, with 2.5 becoming 2. A value beyond the Integer
-      ' range makes CInt throw.
-      varx = CInt(Val(InputBox("Inserire Numero in posizione " & (i + 1) & " della prima combinazione :", " Inserimento manuale ", "")))
+      ' range is capped first, so the range check below rejects it.
+      varx = CInt(Math.Max(-1, Math.Min(91, Val(InputBox("Inserire Numero in posizione " & (i + 1) & " della prima combinazione :", " Inserimento manuale ", "")))))
       If varx = 0 Then
         MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
         ' Aborting leaves the positions already entered in the arrays and text boxes, and Consenso
-        ' keeps its previous value.
+        ' stays False.
         Exit Sub
       End If
       If Not IsNumeric(varx) Or varx < 1 Or varx > 90 Then
@@ -333,7 +334,7 @@ Partial Public Class Form1
     varx = 0
     Dim X As Integer = 0
     Do
-      varx = CInt(Val(InputBox("Inserire Numero in posizione " & (X + 1) & " della seconda combinazione :", " Inserimento manuale ", "")))
+      varx = CInt(Math.Max(-1, Math.Min(91, Val(InputBox("Inserire Numero in posizione " & (X + 1) & " della seconda combinazione :", " Inserimento manuale ", "")))))
       If varx = 0 Then
         MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
         Exit Sub
@@ -364,7 +365,7 @@ Partial Public Class Form1
     varx = 0
     Dim Y As Integer = 0
     Do
-      varx = CInt(Val(InputBox("Inserire Numero in posizione " & (Y + 1) & " della terza combinazione :", " Inserimento manuale ", "")))
+      varx = CInt(Math.Max(-1, Math.Min(91, Val(InputBox("Inserire Numero in posizione " & (Y + 1) & " della terza combinazione :", " Inserimento manuale ", "")))))
       If varx = 0 Then
         MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
         Exit Sub
