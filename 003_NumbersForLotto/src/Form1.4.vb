@@ -217,6 +217,7 @@ K1:
 
                     nr = nr + 1
                     Tentativi = Tentativi + 1
+                    LimCorrettoFuncz = 0
 
                     Randomize()
 
@@ -662,7 +663,8 @@ K1:
                         End If
 
                         ' After 1000 consecutive failures at one position the round is abandoned
-                        ' and NumPassi counts it. LimCorrettoFuncz returns to 0 only on a success.
+                        ' and NumPassi counts it. LimCorrettoFuncz returns to 0 on a success and at
+                        ' the start of each round.
                         If LimCorrettoFuncz = 1000 Then
                             NumPassi = NumPassi + 1
                             Exit For
@@ -1475,7 +1477,10 @@ DoPausa:
                     Application.DoEvents()
 
                     If Pausa = 0 Then
-                        LimGiuste = TextBoxLimitePT.Text
+                        Try
+                            LimGiuste = TextBoxLimitePT.Text
+                        Catch ex As InvalidCastException
+                        End Try
                         ProgressBar1.Maximum = LimGiuste
                         LabeldiStato.Text = " Pausa "
                         BtnPausa.Text = ">"
