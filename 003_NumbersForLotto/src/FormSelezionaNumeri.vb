@@ -32,6 +32,7 @@ Public Class FormSelezionaNumeri
         ' The gradient runs left to right across the whole form width.
         LinearBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Width, 0), colorIni, colorFin)
         e.Graphics.FillRectangle(LinearBrush, 0, 0, Width, Height)
+        LinearBrush.Dispose()
 
     End Sub
 
@@ -40,11 +41,15 @@ Public Class FormSelezionaNumeri
         Dim el As Control
         ' Label2 sits in the panel with TabIndex 90, so the < 91 test keeps it out of the Colori
         ' lookup.
+        Array.Clear(VettNsclelti, 0, VettNsclelti.Length)
+        Conta = 0
         For Each el In Panel1.Controls
             'scorre i controlli nel Pannello e chiede se è un numero della lotteria gia selezionato
             If el.TabIndex + 1 < 91 And ListaN.Contains(CType(el.TabIndex + 1, Int16)) Then
                 'qui sono quelli che gia sono stati inseriti e che devono essere ancora evidenziati 
                 el.BackColor = Form_Archivio.Colori(CType(el.TabIndex + 1, Int16))
+                VettNsclelti(Conta) = el.TabIndex + 1
+                Conta += 1
             Else
                 el.BackColor = Color.White
             End If
@@ -153,6 +158,7 @@ Public Class FormSelezionaNumeri
         ListBoxNum.Items.Clear()
         Form_Archivio.LstEvidenziaN.Clear()
         FuncResetColorEvidenzia()
+        TextBoxTotNum.Text = CType(Conta, String)
 
         ButtonInserisci.Enabled = True
 
