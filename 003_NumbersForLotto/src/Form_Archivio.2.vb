@@ -238,6 +238,7 @@ Partial Public Class Form_Archivio
             If IntGiorno > 0 Or (IntGiorno = 0 And MeseDiff > 0) Or (IntGiorno = 0 And MeseDiff = 0 And MeseEst > 0) Or _
                 (IntGiorno = 0 And MeseDiff = 0 And MeseEst = 0) Then
                 MsgBox(" La Data che hai inserito non è valida ", MsgBoxStyle.Information, Nothing)
+                ButtonAnnulla.Enabled = True
                 Exit Sub
             End If
             '------------------------------------------------------------------------------------------------------------------------------------
@@ -256,6 +257,7 @@ Partial Public Class Form_Archivio
 
                         MsgBox(" Numero non valido, deve essere da 1 a 90 ", MsgBoxStyle.Information, Nothing)
                         Txt.Focus()
+                        ButtonAnnulla.Enabled = True
                         Exit Sub
                     End If
 
@@ -264,6 +266,7 @@ Partial Public Class Form_Archivio
 
                     MsgBox(" Numero non valido, inserisci numero ", MsgBoxStyle.Information, Nothing)
                     Txt.Focus()
+                    ButtonAnnulla.Enabled = True
                     Exit Sub
                 End Try
             Next
@@ -327,6 +330,7 @@ Partial Public Class Form_Archivio
                             End Select
 
                             MsgBox(" Attenzione c'e un numero ripetuto sulla Ruota di " & Ruota11, MsgBoxStyle.Information, Nothing)
+                            ButtonAnnulla.Enabled = True
                             Exit Sub
 
                         End If
@@ -401,6 +405,7 @@ Partial Public Class Form_Archivio
             Next
             '=====================================================================================================================
 
+            Dim Salvato As Boolean = False
             Try
 
                 ' Crea il dialogo e imposta il filtro a suo uso.
@@ -417,6 +422,7 @@ Partial Public Class Form_Archivio
                     mystreamwriter = New StreamWriter(d.FileName, True)
                     Using (mystreamwriter)
                         mystreamwriter.Write(Datax)
+                        Salvato = True
                         ' Chiude il canale.
                         mystreamwriter.Close()
                         mystreamwriter.Dispose()
@@ -429,6 +435,11 @@ Partial Public Class Form_Archivio
                 MsgBox(" File Archivio: " & ex.Message, MsgBoxStyle.Information, Nothing)
 
             End Try
+
+            If Not Salvato Then
+                ButtonAnnulla.Enabled = True
+                Exit Sub
+            End If
 
             DatauEA = ""
             ListaRuote = {"BA", "CA", "FI", "GE", "MI", "NA", "PA", "RM", "TO", "VE", "RN"}
@@ -695,7 +706,7 @@ Partial Public Class Form_Archivio
 
                     If Txt1.TabIndex <> Txt2.TabIndex Then
 
-                        If CInt(Txt2.Text) > 0 Then
+                        If Txt2.Text <> "" AndAlso CInt(Txt2.Text) > 0 Then
 
                             If CInt(Txt2.Text) = CInt(Txt1.Text) Then
 
@@ -703,8 +714,7 @@ Partial Public Class Form_Archivio
                                     Txt1.BackColor = Color.Red
                                     Txt2.BackColor = Color.Red
                                     Colori(CShort(CInt(Txt2.Text))) = Color.Red
-                                End If
-                                If Txt1.BackColor = Color.YellowGreen Then
+                                ElseIf Txt1.BackColor = Color.YellowGreen Then
                                     Txt1.BackColor = Color.Yellow
                                     Txt2.BackColor = Color.Yellow
                                     Colori(CShort(CInt(Txt2.Text))) = Color.Yellow
