@@ -20,9 +20,9 @@ Module ModuloFunzioni_e_Procedure
             Lista90N4 = Form1.Frequenza90Numeri90cicli(w) '----> X capitale
             Lista90N5 = Form1.Frequenza90NumeriUlt2cicli(w) + 1 '----> Max 3 capitali
 
-            ' Example: 50000/1000 = 50, ×1.5 ×(1.3/1.3) ×4 = 300, /10/1000 = 0.03. Small products
+            ' Example: 50000/1000 = 50, ×1.5 ×(1.3/1.3) ×4 ×1 = 300, /10 = 30. Small products
             ' therefore drop to 0 once stored.
-            Lista90N1 *= Lista90N2 * (Lista90N3) * Lista90N4 / 10 / 1000
+            Lista90N1 *= Lista90N2 * (Lista90N3) * Lista90N4 * Lista90N5 / 10
 
             ' Storing a Double in a Long rounds to the nearest whole number, with ties going to
             ' the even one. A value past the Long range throws OverflowException.
