@@ -622,12 +622,14 @@ Partial Public Class Form1
 
          Prog = 0
 
+         NumProgr = -1
+
          For Each RuotaEstraz1 As String In Me.RuoteArchivio
 
             Prog += 1
 
-            ' If there is no row for this wheel and date, NumProgr keeps the value from the
-            ' previous wheel, or 0 for the first one.
+            ' If there is no row for this wheel and date, NumProgr stays -1 and the wheel is
+            ' skipped.
             If RuotaEstraz1 = RuotaEstraz And DtaEstr = Me.DataArchivio(Prog - 1) Then
 
                NumProgr = Prog - 1
@@ -637,6 +639,8 @@ Partial Public Class Form1
          Next
 
          NumRuote += 1
+
+         If NumProgr = -1 Then Continue For
 
          Dim EstOrig(), AmboS() As Integer
 
