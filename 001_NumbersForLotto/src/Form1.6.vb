@@ -109,7 +109,7 @@ Partial Public Class Form1
                     End If
                 Next
 
-                If Contrep >= ContRip - 1 Then
+                If Contrep >= ContRip - 1 And Not TextBoxQuartinePRip.Lines.Contains(NumH) Then
                     TextBoxQuartinePRip.Text = TextBoxQuartinePRip.Text + NumH
                     TextBoxQuartinePRip.Text = TextBoxQuartinePRip.Text + vbNewLine
                     CountSO = CountSO + 1
