@@ -307,21 +307,21 @@ Partial Public Class Form1
                     If snap > CountnmaxTot Then
                         CountnmaxTot = snap
                         If CountQ = 1 Then
-                            N1 = Quaternamax + "  Sortito(" & snap & ") "
+                            N1 = Quaternamax + "  Sortito(" & snap + 1 & ") "
                             Quatern1 = Quaternamax
                         End If
                         If CountQ = 2 Then
-                            N2 = Quaternamax + "  Sortito(" & snap & ") "
+                            N2 = Quaternamax + "  Sortito(" & snap + 1 & ") "
                             Quatern2 = Quaternamax
                         End If
                         If CountQ = 3 Then
-                            N3 = Quaternamax + "  Sortito(" & snap & ") "
+                            N3 = Quaternamax + "  Sortito(" & snap + 1 & ") "
                             Quatern3 = Quaternamax
                         End If
                         ' Each of the 15 passes overwrites its own slot (0 to 14) every time it
                         ' finds a longer run, so ArrayAmbiPU needs at least 15 elements. The count
-                        ' shown is the number of repeats, one less than the occurrences.
-                        ArrayAmbiPU(CountQ - 1) = Quaternamax + "  Sortito(" & snap & ") "
+                        ' shown is the number of occurrences, the run plus one.
+                        ArrayAmbiPU(CountQ - 1) = Quaternamax + "  Sortito(" & snap + 1 & ") "
                         Quatern4 = Quaternamax
                     End If
 
