@@ -240,7 +240,7 @@ Partial Public Class Form1
     Private Sub TextBoxLimitePT_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxLimitePT.Click
 
         Dim LimitePT As Integer
-        LimitePT = Val(InputBox("Inserisci il Limite del Punteggio Totale", "Inserisci Limite"))
+        LimitePT = Math.Max(-1, Math.Min(50000001, Val(InputBox("Inserisci il Limite del Punteggio Totale", "Inserisci Limite"))))
         ' Val returns 0 for Cancel or text, which falls below 100 and is rejected. The accepted
         ' range also bounds tsu in ButtonVisAmbi_Click.
         If Not IsNumeric(LimitePT) Or LimitePT < 100 Or LimitePT > 50000000 Then
@@ -433,7 +433,7 @@ Partial Public Class Form1
             For i As Integer = 1 To NR
                 ' Val returns 0 for Cancel, empty or non-numeric input, so any of these abandons
                 ' the whole entry.
-                terra = Val(InputBox("Inserire Numero in posizione " & i & " della combinazione " & j & " in esame :", "Inserisci Numero"))
+                terra = Math.Max(-1, Math.Min(91, Val(InputBox("Inserire Numero in posizione " & i & " della combinazione " & j & " in esame :", "Inserisci Numero"))))
                 If terra = 0 Then
                     MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", vbInformation, "Parametro errato")
                     Exit Sub

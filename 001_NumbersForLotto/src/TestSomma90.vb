@@ -19,7 +19,7 @@ Public Class TestSomma90
             x = 0
             ' Val turns empty, cancelled or non-numeric input into 0, which aborts the whole
             ' entry.
-            x = Val(InputBox("Inserire Numero in posizione " & riga + 1 & " della combinazione :", "Inserisci Numero", ""))
+            x = Math.Max(-1, Math.Min(91, Val(InputBox("Inserire Numero in posizione " & riga + 1 & " della combinazione :", "Inserisci Numero", ""))))
             If x = 0 Then
                 MsgBox("Devi inserire un numero da 1 a 90, (Annullo)", 64, "Parametro errato") : Exit Sub
             ElseIf Not IsNumeric(x) Or x < 1 Or x > 90 Then
