@@ -201,9 +201,8 @@ Partial Public Class Form1
                     Lista.Clear()
                 Next
                 ' Conta starts at -1, so after reading it is the index of the last stored draw and
-                ' Conta + 1 is the number of accepted lines. Because it is a Short, counting past
-                ' 32767 accepted lines overflows.
-                Dim Conta As Short = -1
+                ' Conta + 1 is the number of accepted lines.
+                Dim Conta As Integer = -1
                 Dim Lunghezza As Short
                 LabelAvvisi.Text = "Apertura del file in corso..."
                 ' Each DoEvents lets the label repaint before the thread blocks for one second.
@@ -273,6 +272,9 @@ Partial Public Class Form1
 
                 Application.DoEvents()
                 LabelAvvisi.Text = "File aperto, righe combinazioni lette = " & Conta + 1
+                If Conta < 0 Then
+                    Exit Sub
+                End If
                 ' The date box starts on the newest draw in the file, which is the last line read.
                 TextBoxDataEstrazione.Text = DataArchivio(Conta)
                 Me.NumEstrazArch = Conta + 1
@@ -435,7 +437,7 @@ Partial Public Class Form1
         If LstArchivio.Count > 0 And Consenso3 = False Then
 
             TabStatistiche.ListBoxN90.Items.Clear()
-            Dim Conta As Short = 0
+            Dim Conta As Integer = 0
             Dim Eca As String
             For Each Eca In LstArchivio
                 ' Rows are numbered from 1 for display, while the list index is zero-based.

@@ -61,7 +61,7 @@ Partial Public Class Form_Archivio
         ' The file is opened only when nothing is loaded and Consenso3 is False. With Consenso3
         ' True, neither branch runs.
         If Form1.LstArchivio.Count < 1 And Form1.Consenso3 = False Then 'Se sono caricate già delle estrazioni non eseguo l'apertura
-            Dim Conta As Int16
+            Dim Conta As Int32
             Dim campoData, Ruote, CampoN, ConteggioCampi11 As String
             Dim Maxcampi, ConteggioCampi As Int16
             Dim CarattereSeparato As Char
@@ -79,8 +79,7 @@ Partial Public Class Form_Archivio
                     Lista.Clear()
                 Next
                 ' Starts at -1, so after n accepted lines it equals n-1, the index of the last
-                ' date, and Conta + 1 is the count. Being Int16, it overflows past 32768 accepted
-                ' lines.
+                ' date, and Conta + 1 is the count.
                 Conta = -1
                 Form1.LabelAvvisi.Text = "Apertura del file in corso..."
                 ' DoEvents lets the notice paint before the blocking pause and the read.
@@ -150,6 +149,7 @@ Partial Public Class Form_Archivio
                 Archiviofile.Dispose()
                 Application.DoEvents()
                 Form1.LabelAvvisi.Text = "File aperto, righe combinazioni lette = " & Conta + 1
+                If Conta < 0 Then Exit Sub
                 ' Indexing by Conta assumes each accepted line added exactly one date.
                 Form1.TextBoxDataEstrazione.Text = Form1.DataArchivio.Item(Conta)
 
