@@ -679,10 +679,10 @@ Partial Public Class Form1
         'Use regular pixels for measurements
         e.Graphics.PageUnit = GraphicsUnit.Pixel
         Static Fnt As New Font("Times New Roman", 9)
-        Static FontHeight As Single = Fnt.GetHeight(e.Graphics)
+        Dim FontHeight As Single = Fnt.GetHeight(e.Graphics)
         ' Rows that fit between the margins. For example, a 900-pixel height and a 15-pixel font
         ' give 60. The loop below stops when count reaches 60, so it prints 59 lines per page.
-        Static LinesPerPage As Short = e.MarginBounds.Height / FontHeight
+        Dim LinesPerPage As Short = e.MarginBounds.Height / FontHeight
         Dim line As String
         Dim count As Short, YPos As Short
 

@@ -469,15 +469,15 @@ Partial Public Class Form1
 
       e.Graphics.PageUnit = GraphicsUnit.Pixel
 
-      ' Static locals are set on the first page ever printed and kept for the life of the form, so
-      ' the first printer's margins fix LinesPerPage for every later print.
+      ' The font is made on the first page ever printed and kept for the life of the form; the line
+      ' height and LinesPerPage are worked out on every page, for the printer in use.
       Static PrtFont As New Font("Times New Roman", 9)
 
-      Static LnHeight As Single = PrtFont.GetHeight(e.Graphics)
+      Dim LnHeight As Single = PrtFont.GetHeight(e.Graphics)
 
       ' MarginBounds are hundredths of an inch and Mono's print Graphics draws in points (72 an
       ' inch), so the height is taken in points. Rounded to Short: 1000 * 0.72 / 14.5 gives 49.66, so 50.
-      Static LinesPerPage As Short = _
+      Dim LinesPerPage As Short = _
       (e.MarginBounds.Height * 0.72 / LnHeight)
 
       ' Count starts at 1 and the loop stops when it reaches LinesPerPage, so a page holds

@@ -28,9 +28,8 @@ Public Class Appunti
         SavFile.Filter = "File di testo|*.txt"
         If SavFile.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim Writer As New StreamWriter(SavFile.FileName)
-            ' WriteLine adds a line break after the text, so each save and reopen leaves one more
-            ' trailing line break.
-            Writer.WriteLine(TextBoxNotes.Text)
+            ' Write saves the text as it is, so a reopened and saved file keeps its length.
+            Writer.Write(TextBoxNotes.Text)
             Writer.Close()
         End If
     End Sub
@@ -73,11 +72,11 @@ Public Class Appunti
                                     ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         e.Graphics.PageUnit = GraphicsUnit.Pixel
         Static PrintFont As New Font("Times New Roman", 9)
-        Static LineHeight As Single = PrintFont.GetHeight(e.Graphics)
-        ' Static values are worked out on the first page only and kept for later print jobs.
+        Dim LineHeight As Single = PrintFont.GetHeight(e.Graphics)
+        ' Line height and count are worked out on every page, for the printer in use.
         ' MarginBounds are hundredths of an inch and Mono's print Graphics draws in points (72 an
         ' inch), so the height is taken in points. Example: 1250 * 0.72 / 15 gives 60.
-        Static LineCount As Short = e.MarginBounds.Height * 0.72 / LineHeight
+        Dim LineCount As Short = e.MarginBounds.Height * 0.72 / LineHeight
         Dim CurrentLine As String
         Dim Counter As Short
         Dim yPos As Short

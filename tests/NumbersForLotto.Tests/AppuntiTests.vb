@@ -38,8 +38,8 @@ Public Class AppuntiTests
                               Return {s, a.TextBoxNotes.Font.Size & " " & a.TextBoxNotes.Font.Bold & " " & (a.TextBoxNotes.Font.GetHeight() > 0) & " " &
                                          a.TextBoxNotes.ForeColor.Name & " " & a.TopMost & " " & a.BtnTop.Text}
                           End Function)
-        Assert.Equal("Bari 7 23 45" & Environment.NewLine, File.ReadAllText(nome))
-        Assert.Equal("[]Bari 7 23 45" & Environment.NewLine, r(0))
+        Assert.Equal("Bari 7 23 45", File.ReadAllText(nome))
+        Assert.Equal("[]Bari 7 23 45", r(0))
         Assert.Equal("14 False True Red True TopOn", r(1))
     End Sub
 End Class
