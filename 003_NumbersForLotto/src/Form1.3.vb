@@ -14,9 +14,10 @@ Partial Public Class Form1
         'Elaborazione delle tre Cartelle
         NRet = 0
         For i = 0 To 4
-            ' Conversion from String to Integer happens here, so text that is not numeric fails
-            ' before the checks below. Zero is reported separately from the range check.
-            NRet = comb1(i)
+            ' Text that is not numeric becomes -1, which the range check below rejects. Zero is
+            ' reported separately from the range check.
+            NRet = -1
+            If comb1(i) Is Nothing OrElse IsNumeric(comb1(i)) Then NRet = comb1(i)
             If NRet = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
@@ -47,7 +48,8 @@ Partial Public Class Form1
         Next
         NRet = 0
         For x = 0 To 4
-            NRet = comb2(x)
+            NRet = -1
+            If comb2(x) Is Nothing OrElse IsNumeric(comb2(x)) Then NRet = comb2(x)
             If NRet = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
@@ -74,7 +76,8 @@ Partial Public Class Form1
         Next
         NRet = 0
         For x = 0 To 4
-            NRet = comb3(x)
+            NRet = -1
+            If comb3(x) Is Nothing OrElse IsNumeric(comb3(x)) Then NRet = comb3(x)
             If NRet = 0 Then
                 MsgBox("Errore Nothing, (Annullo)", MsgBoxStyle.Information, "Parametro errato")
                 Exit Sub
