@@ -106,6 +106,14 @@ Public Class AggiornaArchivioTests
             Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
             Assert.Contains(" Numero non valido, deve essere da 1 a 90 ", Ui.Messaggi)
 
+            ' Cancelling the save dialog saves nothing: the loaded draws and the file stay as they were.
+            Ui.Esegui(Sub() a.TextBox1.Text = "1")
+            Ui.Premi(DialogResult.Yes)
+            Ui.Premi(DialogResult.Cancel)
+            Ui.Esegui(Sub() a.ButtonConferma.PerformClick())
+            Assert.Equal(conta, Ui.Esegui(Function() f.LstArchivio.Count))
+            Assert.Equal(nome, Ui.FileArchivio)
+
             ' The main window shows an older date, as after "<" or Vedi Archivio: the archive is
             ' still renamed from the name of its last draw.
             Ui.Esegui(Sub()
@@ -179,11 +187,24 @@ Public Class AggiornaArchivioTests
                       scelta.Btn86.PerformClick()
                       scelta.ButtonInserisci.PerformClick()
                       scelta.Close()
+                      ' Opened again it shows 86 chosen: a click takes it out, another puts it back.
+                      a.BtnEvidenziaN.PerformClick()
+                      scelta = NumbersForLotto.My.MyProject.Forms.FormSelezionaNumeri
+                      Assert.Equal("1", scelta.TextBoxTotNum.Text)
+                      scelta.Btn86.PerformClick()
+                      Assert.Equal("0", scelta.TextBoxTotNum.Text)
+                      scelta.Btn86.PerformClick()
+                      scelta.Close()
                       a.ButtonIndietro.PerformClick()
                       a.ButtonAvanti.PerformClick()
                       Assert.Equal(Color.Lime.ToArgb(), a.TextBox1.BackColor.ToArgb())   ' 86, first of Bari on 2022/07/21
                       a.BtnClear.PerformClick()
                       Assert.Equal(Color.White.ToArgb(), a.TextBox1.BackColor.ToArgb())
+                      ' Repeats are marked while a box is still empty.
+                      Dim caselle = a.TableLayoutPanel2.Controls.Cast(Of Control)().ToList()
+                      caselle.Last().Text = ""
+                      a.BtnEvRipetuti.PerformClick()
+                      Assert.Contains(caselle, Function(c) c.BackColor <> Color.White)
                       a.Close()
                   End Sub)
     End Sub

@@ -22,12 +22,18 @@ Public Class ElaborazioneTests
         Ui.Esegui(Sub() Ui.Evento(f.TextBoxLimitePT, "Click"))
         Assert.Equal("100", Ui.Esegui(Function() f.TextBoxLimitePT.Text))
 
-        ' || is pressed as the run starts; once paused it is pressed again, then Stop.
+        ' || is pressed as the run starts; once paused the limit box is emptied, as to type a new
+        ' limit, for a few polls of the pause; then || is pressed again, then Stop.
         Dim visti As New List(Of String)
+        Dim attese = 0
         Ui.Esegui(Sub()
                       Dim orologio As New Timer With {.Interval = 100}
                       AddHandler orologio.Tick, Sub()
                                                     If f.LabeldiStato.Text <> " Pausa " Then Return
+                                                    f.TextBoxLimitePT.Text = ""
+                                                    attese += 1
+                                                    If attese < 5 Then Return
+                                                    f.TextBoxLimitePT.Text = "100"
                                                     orologio.Stop()
                                                     visti.Add(f.BtnPausa.Text)
                                                     f.BtnPausa.PerformClick()

@@ -32,6 +32,10 @@ Public Class PulsantiTests
         Dim numeri = Regex.Matches(sezione, "\d+").Cast(Of Match)().Select(Function(m) CInt(m.Value)).ToList()
         Assert.Equal(CInt(Ui.Esegui(Function() f.NupdowNum.Value)), numeri.Count)
         Assert.All(numeri, Sub(n) Assert.InRange(n, 1, 90))
+        ' The ranking by spia scores lists numbers too: the scores are not all rounded away to 0.
+        inizio = testo.IndexOf(":", testo.IndexOf("I numeri più sortiti statisticamente"))
+        sezione = testo.Substring(inizio, testo.IndexOf("Numeri presenti in entrambi") - inizio)
+        Assert.InRange(Regex.Matches(sezione, "\d+").Count, 1, numeri.Count)
     End Sub
 
     <Fact>

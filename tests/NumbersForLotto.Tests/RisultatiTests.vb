@@ -1,3 +1,5 @@
+Imports System.Text.RegularExpressions
+
 Public Class RisultatiTests
     <Fact>
     Public Sub DopoLElaborazioneSiVedonoIRisultatiESiRigenera()
@@ -6,6 +8,7 @@ Public Class RisultatiTests
         Ui.Scrivi("100")
         Ui.Esegui(Sub() Ui.Evento(f.TextBoxLimitePT, "Click"))
         Ui.Esegui(Sub() f.BtnElabora.PerformClick())
+        Dim ambi = Ui.Esegui(Function() f.LstBoxAmbi.ToList())
         Assert.Equal(" Ho terminato la ricerca numerica, ok ora puoi Visualizzare i risultati.", Ui.Esegui(Function() f.LabelAvvisi.Text))
 
         Dim visto = Ui.Esegui(Function()
@@ -35,5 +38,9 @@ Public Class RisultatiTests
                       " Ricerca delle cinquine più sortite conclusa con successo. ",
                       "3", "2", "2", "3", "4", " Bene ora puoi proseguire con l'Elaborazione Gold"}, visto)
         Assert.All(visto.Skip(2).Take(2), Sub(t) Assert.StartsWith(" Ambi  +  usciti= ", t))
+        ' v.A and A show each pair with the number of times it was drawn.
+        Dim mostrati = Regex.Matches(visto(2) & visto(3), "( \d+ \d+)  Sortito\((\d+)\)").Cast(Of Match)().ToList()
+        Assert.Equal(6, mostrati.Count)
+        Assert.All(mostrati, Sub(m) Assert.Equal(ambi.Where(Function(a) a = m.Groups(1).Value).Count(), CInt(m.Groups(2).Value)))
     End Sub
 End Class

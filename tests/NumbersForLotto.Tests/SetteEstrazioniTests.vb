@@ -20,6 +20,14 @@ Public Class SetteEstrazioniTests
         Assert.InRange(righe.Count, 1, 90)
         Assert.Equal(righe.Count.ToString(), elenco.Groups(2).Value)
         Assert.All(righe.Cast(Of Match), Sub(m) Assert.True(CInt(m.Groups(2).Value) >= 3))
+
+        ' On the archive's first draw there are not 7 draws before it: the program says so.
+        testo = Ui.Esegui(Function()
+                              f.TextBoxDataEstrazione.Text = f.DataArchivio.First()
+                              f.Btn7e.PerformClick()
+                              Return f.TB_Esiti.Text & f.Btn7e.Enabled
+                          End Function)
+        Assert.EndsWith(" Estrazioni in archivio insufficienti per la ricerca !  ========>>>>>>> True", testo)
     End Sub
 
     <Fact>
