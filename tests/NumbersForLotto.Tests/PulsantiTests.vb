@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 Imports NumbersForLotto
 Imports NumbersForLotto.My
 
-''' <summary>The main window's buttons joined to their handlers (jobs 7, 8, 12, 13, 16, 17, 21, 22, 23).</summary>
+''' <summary>The main window's buttons joined to their handlers.</summary>
 Public Class PulsantiTests
     Private Shared Function Pronto() As Form1
         Dim f = Ui.Avvia()
