@@ -182,10 +182,10 @@ Partial Public Class Form_Archivio
 
     Private Sub ButtonConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConferma.Click
 
-        Dim IntAnno, IntMese, NumEA As Integer
-        Dim IntGiorno, AnnoEst As Short
-        Dim MeseEst As Short
-        Dim GiornoEst, AnnoApp, MeseApp, GiornoApp, MeseDiff, IndRuota, I As Short
+        Dim AnnoUEA, AnnoEst, NumEA As Integer
+        Dim AnnoDiff, NumEstratto As Short
+        Dim GiornoDiff As Short
+        Dim MeseEst, GiornoEst, MeseUEA, GiornoUEA, MeseDiff, IndRuota, I As Short
         Dim AnnoEstTXT, MeseEstTXT, GiornoEstTxt As String
 
         Dim RisposestaSalva As MsgBoxResult
@@ -217,26 +217,23 @@ Partial Public Class Form_Archivio
             ' DataUltEstraz must be "year/month/day" with three parts, otherwise the indexing
             ' below throws before any check runs.
             Dim ElementiDataUEA() As String = DatauEA.Split("/")
-            IntAnno = ElementiDataUEA(0)
-            MeseApp = CInt(ElementiDataUEA(1))
-            GiornoApp = CInt(ElementiDataUEA(2))
-            ' The names here do not match what they hold: IntMese gets the entered year, GiornoEst
-            ' the month and AnnoApp the day, while IntAnno, MeseApp and GiornoApp hold the last
-            ' archived date.
-            IntMese = NumUpDownAnno.Value
-            GiornoEst = NumUpDownMese.Value
-            AnnoApp = NumUpDownGiorno.Value
-            ' IntGiorno, MeseDiff and MeseEst are the year, month and day differences (last
+            AnnoUEA = ElementiDataUEA(0)
+            MeseUEA = CInt(ElementiDataUEA(1))
+            GiornoUEA = CInt(ElementiDataUEA(2))
+            AnnoEst = NumUpDownAnno.Value
+            MeseEst = NumUpDownMese.Value
+            GiornoEst = NumUpDownGiorno.Value
+            ' AnnoDiff, MeseDiff and GiornoDiff are the year, month and day differences (last
             ' archived minus entered), tested in that order. The new date passes only when it is
             ' strictly later: with the same year and month and a last day of 10, entered day 10
             ' gives 0 and is rejected, and day 11 gives -1 and passes.
-            IntGiorno = IntAnno - IntMese
-            MeseDiff = MeseApp - GiornoEst
-            MeseEst = GiornoApp - AnnoApp
+            AnnoDiff = AnnoUEA - AnnoEst
+            MeseDiff = MeseUEA - MeseEst
+            GiornoDiff = GiornoUEA - GiornoEst
 
 
-            If IntGiorno > 0 Or (IntGiorno = 0 And MeseDiff > 0) Or (IntGiorno = 0 And MeseDiff = 0 And MeseEst > 0) Or _
-                (IntGiorno = 0 And MeseDiff = 0 And MeseEst = 0) Then
+            If AnnoDiff > 0 Or (AnnoDiff = 0 And MeseDiff > 0) Or (AnnoDiff = 0 And MeseDiff = 0 And GiornoDiff > 0) Or _
+                (AnnoDiff = 0 And MeseDiff = 0 And GiornoDiff = 0) Then
                 MsgBox(" La Data che hai inserito non è valida ", MsgBoxStyle.Information, Nothing)
                 ButtonAnnulla.Enabled = True
                 Exit Sub
@@ -251,9 +248,9 @@ Partial Public Class Form_Archivio
                     ' Any text that cannot convert, including an empty box or one too large for a
                     ' Short, falls into the Catch. Every control in the panel is treated as a
                     ' number box, so the panel must hold only the 55 entry boxes.
-                    AnnoEst = CInt(Txt.Text)
+                    NumEstratto = CInt(Txt.Text)
 
-                    If AnnoEst < 1 Or AnnoEst > 90 Then
+                    If NumEstratto < 1 Or NumEstratto > 90 Then
 
                         MsgBox(" Numero non valido, deve essere da 1 a 90 ", MsgBoxStyle.Information, Nothing)
                         Txt.Focus()
