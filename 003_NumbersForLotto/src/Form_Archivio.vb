@@ -62,7 +62,7 @@ Partial Public Class Form_Archivio
         ' True, neither branch runs.
         If Form1.LstArchivio.Count < 1 And Form1.Consenso3 = False Then 'Se sono caricate già delle estrazioni non eseguo l'apertura
             Dim Conta As Int32
-            Dim campoData, Ruote, CampoN, ConteggioCampi11 As String
+            Dim campoData, CampoN, NewData As String
             Dim Maxcampi, ConteggioCampi As Int16
             Dim CarattereSeparato As Char
 
@@ -162,15 +162,15 @@ Partial Public Class Form_Archivio
                 Form1.DataUltEstraz = Form1.DataArchivio.Item(Conta)
 
                 'Inserisco nomi predefiniti per evitare errori
-                ConteggioCampi11 = Form1.TextBoxDataEstrazione.Text.Trim().Replace("/", "-")
+                NewData = Form1.TextBoxDataEstrazione.Text.Trim().Replace("/", "-")
 
                 Try
                     Form1.NomeArchivio = ApriFileDialog.FileName
                     ' Only the default file of the archive folder, with the same case, is renamed, to
                     ' storico01-oggi-dd-mm-yyyy.txt. A failure is only shown, and loading goes on.
                     If Path.GetFullPath(ApriFileDialog.FileName) = Path.GetFullPath(Path.Combine("C:\Archivio_Estrazioni_NforLotto", "storico01-oggi.txt")) Then 'Se c'è il file attuale lo rinomino
-                        My.Computer.FileSystem.RenameFile(ApriFileDialog.FileName, "storico01-oggi-" & ConteggioCampi11 & ".txt")
-                        Form1.NomeArchivio = Path.Combine(Path.GetDirectoryName(ApriFileDialog.FileName), "storico01-oggi-" & ConteggioCampi11 & ".txt")
+                        My.Computer.FileSystem.RenameFile(ApriFileDialog.FileName, "storico01-oggi-" & NewData & ".txt")
+                        Form1.NomeArchivio = Path.Combine(Path.GetDirectoryName(ApriFileDialog.FileName), "storico01-oggi-" & NewData & ".txt")
                     End If
                 Catch ex As Exception
                     MsgBox(ex.Message)
