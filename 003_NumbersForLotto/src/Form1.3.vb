@@ -254,7 +254,7 @@ Partial Public Class Form1
         Dim SNJ11, SNJ12, SNJ13 As Int32
         Dim SNJ14, SNJ15 As Int32
         Dim SNJ23, SNJ24, SNJ25 As Int32
-        Dim xYxt As Int32
+        Dim SJRisultante As Int32
         Dim i As Int32
 
         'Inizializza i vettori
@@ -320,8 +320,8 @@ Partial Public Class Form1
         SNJ25 = VNJT1(2) + VNJT2(2) + VNJT3(2)
         SNJ14 = VNJT1(3) + VNJT2(3) + VNJT3(3)
         SNJ15 = VNJT1(4) + VNJT2(4) + VNJT3(4)
-        xYxt = 0
-        xYxt = SommaJT(SNJ23) + SommaJT(SNJ24) + SommaJT(SNJ25) + SommaJT(SNJ14) + SommaJT(SNJ15)
+        SJRisultante = 0
+        SJRisultante = SommaJT(SNJ23) + SommaJT(SNJ24) + SommaJT(SNJ25) + SommaJT(SNJ14) + SommaJT(SNJ15)
 
         'Visualizza diversi Parametri nella Form Avvio Classe
         'RESET vari
@@ -332,30 +332,30 @@ Partial Public Class Form1
         TextBoxSJ1.Text = SNJ11
         TextBoxSJ2.Text = SNJ12
         TextBoxSJ3.Text = SNJ13
-        TextBoxSJRis.Text = xYxt
+        TextBoxSJRis.Text = SJRisultante
         TextBoxSJTot.Text = TotDCGJT
-        If xYxt = SNJ11 Or xYxt = SNJ12 Or xYxt = SNJ13 Then
+        If SJRisultante = SNJ11 Or SJRisultante = SNJ12 Or SJRisultante = SNJ13 Then
             TextBoxSJRis.BackColor = Color.GreenYellow
         Else
             TextBoxSJRis.BackColor = Color.White
         End If
-        If xYxt = SNJ12 Then
+        If SJRisultante = SNJ12 Then
             TextBoxSJ2.BackColor = Color.Gold
         Else
             TextBoxSJ2.BackColor = Color.White
         End If
-        If xYxt = SNJ11 Then
+        If SJRisultante = SNJ11 Then
             TextBoxSJ1.BackColor = Color.Gold
         Else
             TextBoxSJ1.BackColor = Color.White
         End If
-        If xYxt = SNJ13 Then
+        If SJRisultante = SNJ13 Then
             TextBoxSJ3.BackColor = Color.Gold
         Else
             TextBoxSJ3.BackColor = Color.White
         End If
-        ' These checks run after the ones against xYxt, so a pair of equal draw totals turns gold
-        ' even when the Else branch above reset it to white.
+        ' These checks run after the ones against SJRisultante, so a pair of equal draw totals turns
+        ' gold even when the Else branch above reset it to white.
         If SNJ11 = SNJ12 Then
             TextBoxSJ1.BackColor = Color.Gold
             TextBoxSJ2.BackColor = Color.Gold
