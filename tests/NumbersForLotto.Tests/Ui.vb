@@ -155,7 +155,6 @@ Public Module Ui
                 SyncLock Risposte
                     If Risposte.Count > 0 Then risposta = Risposte.Dequeue()
                 End SyncLock
-                System.Console.Error.WriteLine("DIALOG " & f.GetType().FullName & " | " & String.Join(", ", Controlli(f).Select(Function(c) c.GetType().Name & ":" & c.Name & ":" & c.Text & ":" & c.Enabled)))
                 Try
                     If risposta Is Nothing Then Clicca(f, If(campo IsNot Nothing, DialogResult.OK, DialogResult.Cancel)) Else risposta(f)
                 Catch ex As Exception
