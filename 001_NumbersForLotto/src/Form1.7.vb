@@ -213,7 +213,7 @@ Partial Public Class Form1
                 QuartoEstr.Clear()
                 QuintoEstr.Clear()
                 ' cont ends as the index of the last kept line, so cont + 1 is the count and
-                ' DataArchivio(cont) the date of the last line in the file.
+                ' DataArchivio(cont) the date of the last kept line.
                 Dim cont As Integer = -1
                 LabelAvvisi.Text = "Apertura del file in corso..."
                 ' DoEvents before and after the pause lets the label repaint; the form does not
@@ -277,7 +277,8 @@ Partial Public Class Form1
                                 Exit For
                             End If
                         Next
-                        LstArchivio.Add(String123)
+                        ' A line with no separator gives no date, so it is neither counted nor kept.
+                        If indice = 0 Then cont = cont - 1 Else LstArchivio.Add(String123)
 
                     End If
                 Loop

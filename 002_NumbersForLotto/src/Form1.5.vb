@@ -261,7 +261,8 @@ Partial Public Class Form1
                                 Exit For
                             End If
                         Next
-                        LstArchivio.Add(Riga)
+                        ' A line with no separator gives no date, so it is neither counted nor kept.
+                        If Lunghezza = 0 Then Conta -= 1 Else LstArchivio.Add(Riga)
                     End If
 
                 End While

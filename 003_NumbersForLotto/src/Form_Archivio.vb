@@ -138,9 +138,10 @@ Partial Public Class Form_Archivio
                             End If
                             If ConteggioCampi = 7 Then Exit For
                         Next
-                        ' The whole line is kept even when fewer than seven fields were found, so
-                        ' this list and the field lists can differ in length.
-                        Form1.LstArchivio.Add(riga)
+                        ' A line with no separator gives no date, so it is neither counted nor kept.
+                        ' Any other line is kept whole even when fewer than seven fields were found,
+                        ' so this list and the field lists can differ in length.
+                        If ConteggioCampi = 0 Then Conta = Conta - 1 Else Form1.LstArchivio.Add(riga)
                     End If
 
                 Loop
@@ -150,7 +151,7 @@ Partial Public Class Form_Archivio
                 Application.DoEvents()
                 Form1.LabelAvvisi.Text = "File aperto, righe combinazioni lette = " & Conta + 1
                 If Conta < 0 Then Exit Sub
-                ' Indexing by Conta assumes each accepted line added exactly one date.
+                ' Each counted line added exactly one date, so Conta indexes the last one.
                 Form1.TextBoxDataEstrazione.Text = Form1.DataArchivio.Item(Conta)
 
                 LabelUEA.Text = " Ultima Estr. in Archivio del  " & Form1.DataArchivio.Item(Conta)

@@ -159,6 +159,7 @@ Public Class AggiornaArchivioTests
         Dim f = Ui.Avvia()
         Ui.ScegliRuota(f, "Bari")
         Dim conta = Ui.Esegui(Function() f.DataArchivio.Count)
+        Dim nomeArchivio = Ui.Esegui(Function() f.NomeArchivio)
         Dim clic As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         ' "<" from 2020/01/07 gives "Dati immessi non validi", which empties the archive list, so
         ' Manuale asks for the archive again.
@@ -167,12 +168,16 @@ Public Class AggiornaArchivioTests
                       Ui.Evento(f.BtnIndietro, "MouseDown", clic)
                       Ui.Evento(f.BtnIndietro, "MouseUp", clic)
                   End Sub)
-        Ui.ScegliFile(Path.GetFileName(Ui.FileArchivio))
+        ' The archive picked has a title line, which is neither counted nor kept.
+        Ui.ScegliFile(Ui.ArchivioConTitolo())
         Ui.Esegui(Sub() f.BtnAggiornaMan.PerformClick())
         Dim a = Ui.Esegui(Function() NumbersForLotto.My.MyProject.Forms.Form_Archivio)
-        Dim visto = Ui.Esegui(Function() f.DataArchivio.Count & " " & f.QuintoEstr.Count)
-        Ui.Esegui(Sub() a.Close())
-        Assert.Equal(conta & " " & conta, visto)
+        Dim visto = Ui.Esegui(Function() f.DataArchivio.Count & " " & f.QuintoEstr.Count & " " & f.LstArchivio.Count & " " & a.LabelUEA.Text.Trim())
+        Ui.Esegui(Sub()
+                      a.Close()
+                      f.NomeArchivio = nomeArchivio
+                  End Sub)
+        Assert.Equal(conta & " " & conta & " " & conta & " Ultima Estr. in Archivio del  2022/07/21", visto)
     End Sub
 
     <Fact>

@@ -33,6 +33,7 @@ Public Class DateTests
         Dim f = Ui.Avvia()
         Ui.ScegliRuota(f, "Bari")
         Dim conta = Ui.Esegui(Function() f.DataArchivio.Count)
+        Dim nomeArchivio = Ui.Esegui(Function() f.NomeArchivio)
         Dim clic As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         ' From 2020/01/07, "<" reaches 2020/01/04, which lacks three Bari draws: the message takes
         ' the mouse-up, and the date must stay while the button is no longer held.
@@ -42,17 +43,19 @@ Public Class DateTests
                                      Ui.Attendi(1700)
                                      Return f.TextBoxDataEstrazione.Text & " " & f.TimerDataI.Enabled
                                  End Function)
-        ' ">" then asks for the archive again, which takes the place of the one read before.
-        Ui.ScegliFile(Path.GetFileName(Ui.FileArchivio))
+        ' ">" then asks for the archive again, which takes the place of the one read before; its
+        ' title line is neither counted nor kept.
+        Ui.ScegliFile(Ui.ArchivioConTitolo())
         Dim avanti = Ui.Esegui(Function()
                                    Ui.Evento(f.BtnAvanti, "MouseDown", clic)
                                    Ui.Attendi(1700)
-                                   Dim s = f.TextBoxDataEstrazione.Text & " " & f.TimerDataA.Enabled & " " & f.DataArchivio.Count & " " & f.QuintoEstr.Count
+                                   Dim s = f.TextBoxDataEstrazione.Text & " " & f.TimerDataA.Enabled & " " & f.DataArchivio.Count & " " & f.QuintoEstr.Count & " " & f.LstArchivio.Count
                                    Ui.Evento(f.BtnAvanti, "MouseUp", clic)
+                                   f.NomeArchivio = nomeArchivio
                                    Return s
                                End Function)
         Assert.Equal("2020/01/04 False", indietro)
         Assert.Contains(" Dati immessi non validi ", Ui.Messaggi)
-        Assert.Equal("2022/07/21 False " & conta & " " & conta, avanti)
+        Assert.Equal("2022/07/21 False " & conta & " " & conta & " " & conta, avanti)
     End Sub
 End Class

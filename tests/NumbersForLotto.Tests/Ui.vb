@@ -88,6 +88,13 @@ Public Module Ui
         End Get
     End Property
 
+    ''' <summary>A copy of the archive, in its folder, with a title line first that has no separator; returns its file name.</summary>
+    Public Function ArchivioConTitolo() As String
+        Dim nome = Path.Combine(Path.GetDirectoryName(FileArchivio), "con-titolo.txt")
+        File.WriteAllLines(nome, {"ArchivioEstrazioniLotto"}.Concat(File.ReadAllLines(FileArchivio)))
+        Return Path.GetFileName(nome)
+    End Function
+
     ''' <summary>
     ''' Presses a wheel button on the main window; the first time, the archive is opened by its
     ''' name from the file dialog, which starts in the archive folder, as a person would.
